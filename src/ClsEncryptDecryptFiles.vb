@@ -1,0 +1,54 @@
+Imports System.IO
+Imports System.Text
+Imports System.Security.Cryptography
+Public Class ClsEncryptDecryptFiles
+    Private KeyValue As String
+    Public Sub New(_KEY As String)
+        Me.KeyStr = _KEY
+    End Sub
+
+    Public Property KeyStr As String
+        Get
+            Return Me.KeyValue
+        End Get
+        Set
+            Me.KeyValue = Value
+        End Set
+    End Property
+
+
+    Public Function Encryption(Path As String) As Byte()
+        Dim input As Byte() = File.ReadAllBytes(Path)
+        Dim rm As New RijndaelManaged()
+        Dim d As New SHA256Cng()
+        Dim Key() As Byte
+        Dim ENPassWord = ""
+        Try
+            Key = d.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
+            rm.Key = Key
+            rm.Mode = CipherMode.ECB
+            Dim cTransform As ICryptoTransform = rm.CreateEncryptor()
+            Dim cipherText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
+            Return (cipherText)
+        Catch ex As Exception
+
+        End Try
+
+    End Function
+    Public Function Decryption(Path As String) As Byte()
+        Dim input As Byte() = File.ReadAllBytes(Path)
+        Dim RM As New RijndaelManaged()
+        Dim d As New SHA256Cng()
+        Dim Key() As Byte
+        Try
+            Key = d.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
+            RM.Key = Key
+            RM.Mode = CipherMode.ECB
+            Dim cTransform As ICryptoTransform = RM.CreateDecryptor()
+            Dim cipherText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
+            Return cipherText
+        Catch ex As Exception
+        End Try
+    End Function
+
+End Class

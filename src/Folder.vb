@@ -1,0 +1,451 @@
+Imports System.Security
+Imports System.Security.AccessControl
+Imports System.Security.Cryptography
+Imports System.IO
+Imports System.Threading
+Public Class Folder
+    Dim strFileToEncrypt As String
+    Dim strFileToDecrypt As String
+    Dim strOutputEncrypt As String
+    Dim strOutputDecrypt As String
+
+    Dim fsInput As System.IO.FileStream
+    Dim fsOutput As System.IO.FileStream
+    Dim ThreadCheckFilesOnFolder As Thread
+    Dim CancelAction As Boolean
+    Dim filessource As Integer = 0
+    Dim NumberOfFiles As Double
+    Private Enum CryptoAction
+        ActionEncrypt = 1
+        ActionDecrypt = 2
+    End Enum
+    Dim csCryptoStream As CryptoStream
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Control.CheckForIllegalCrossThreadCalls = False
+        Me.Text = "Folder Lock And Unlock" & My.Application.Info.Version.ToString
+        Show()
+    End Sub
+
+    Private Function CreateKey(ByVal strPassword As String) As Byte()
+        Dim chrData() As Char = strPassword.ToCharArray
+        Dim intLength As Integer = chrData.GetUpperBound(0)
+        Dim bytDataToHash(intLength) As Byte
+
+        For i As Integer = 0 To chrData.GetUpperBound(0)
+            bytDataToHash(i) = CByte(Asc(chrData(i)))
+        Next
+
+        Dim SHA512 As New SHA512Managed
+        Dim bytResult As Byte() = SHA512.ComputeHash(bytDataToHash)
+
+        Dim bytKey(31) As Byte
+
+        For i As Integer = 0 To 31
+            bytKey(i) = bytResult(i)
+        Next
+
+        Return bytKey
+    End Function
+
+    Private Function CreateIV(ByVal strPassword As String) As Byte()
+        Dim chrData() As Char = strPassword.ToCharArray
+        Dim intLength As Integer = chrData.GetUpperBound(0)
+        Dim bytDataToHash(intLength) As Byte
+
+        For i As Integer = 0 To chrData.GetUpperBound(0)
+            bytDataToHash(i) = CByte(Asc(chrData(i)))
+        Next
+
+        Dim SHA512 As New SHA512Managed
+        Dim bytResult As Byte() = SHA512.ComputeHash(bytDataToHash)
+
+        Dim bytIV(15) As Byte
+
+        For i As Integer = 32 To 47
+            bytIV(i - 32) = bytResult(i)
+        Next
+
+        Return bytIV
+    End Function
+
+    Private Sub EncryptOrDecryptFile(ByVal strInputFile As String, _
+                                     ByVal strOutputFile As String, _
+                                     ByVal bytKey() As Byte, _
+                                     ByVal bytIV() As Byte, _
+                                     ByVal Direction As CryptoAction)
+        Try
+            fsInput = New System.IO.FileStream(strInputFile, IO.FileMode.Open, IO.FileAccess.Read)
+            fsOutput = New System.IO.FileStream(strOutputFile, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+            fsOutput.SetLength(0)
+            Dim bytBuffer(4096) As Byte 'holds a block of bytes for processing
+            Dim lngBytesProcessed As Long = 0 'running count of bytes processed
+            Dim lngFileLength As Long = fsInput.Length 'the input file's length
+            Dim intBytesInCurrentBlock As Integer 'current bytes being processed
+
+            Dim RMCrypto As New RijndaelManaged()
+            pbStatus.Value = 0
+            pbStatus.Maximum = 100
+            Select Case Direction
+                Case CryptoAction.ActionEncrypt
+                    csCryptoStream = _
+                        New CryptoStream(fsOutput, _
+                            RMCrypto.CreateEncryptor(bytKey, bytIV), _
+                            CryptoStreamMode.Write)
+                Case CryptoAction.ActionDecrypt
+                    csCryptoStream = _
+                        New CryptoStream(fsOutput, _
+                            RMCrypto.CreateDecryptor(bytKey, bytIV), _
+                            CryptoStreamMode.Write)
+            End Select
+
+            While lngBytesProcessed < lngFileLength
+                intBytesInCurrentBlock = fsInput.Read(bytBuffer, 0, 4096)
+                csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
+                lngBytesProcessed = lngBytesProcessed + CLng(intBytesInCurrentBlock)
+                pbStatus.Value = CInt((CDbl(lngBytesProcessed) / CDbl(lngFileLength)) * 100)
+            End While
+
+            csCryptoStream.Close()
+            fsInput.Close()
+            fsOutput.Close()
+
+            If Direction = CryptoAction.ActionEncrypt Then
+                Dim fileToDelete As New IO.FileInfo(strFileToEncrypt)
+                fileToDelete.Delete()
+            End If
+            If Direction = CryptoAction.ActionDecrypt Then
+                Dim fileToDelete As New IO.FileInfo(strInputFile)
+                fileToDelete.Delete()
+            End If
+
+            Dim strTemp As String = vbCrLf
+            If Direction = CryptoAction.ActionEncrypt Then
+
+                lblMessagesInfo.Text = "Encryption Complete. Total bytes processed = " & lngBytesProcessed.ToString
+                pbStatus.Value = 0
+
+            Else
+                lblMessagesInfo.Text = "Decryption Complete. Total bytes processed = " & lngBytesProcessed.ToString
+                pbStatus.Value = 0
+            End If
+        Catch exArgument As System.Exception When Err.Number = 53
+            lblMessagesInfo.Text = "Please check to make sure the path and filename are correct and if the file exists."
+        Catch exFile As System.Exception
+
+            fsInput.Close()
+            fsOutput.Close()
+
+            If Direction = CryptoAction.ActionDecrypt Then
+                Dim fileToDelete2 As New IO.FileInfo(lblNameFileDestinationToEnCrypt.Text)
+                fileToDelete2.Delete()
+                pbStatus.Value = 0
+                lblNameFileToEnCrypt.Text = ""
+            Else
+                Dim fileToDelete As New IO.FileInfo(lblNameFileDestinationToEnCrypt.Text)
+                fileToDelete.Delete()
+                pbStatus.Value = 0
+                lblNameFileToEnCrypt.Text = ""
+                lblMessagesInfo.Text = "This file cannot be encrypted."
+            End If
+
+        End Try
+    End Sub
+
+    Private Sub btnEncrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEncrypt.Click
+        If txtFolderPath.Text = "" Then
+            MsgBox("Please choose a folder")
+        ElseIf txtPassEncryptDecrypt.Text = "" Then
+            MsgBox("Please enter encrypt password")
+        ElseIf My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
+            Me.ThreadCheckFilesOnFolder = New Threading.Thread(New Threading.ThreadStart(AddressOf BeginCheckFiles))
+            Me.ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
+            Me.ThreadCheckFilesOnFolder.Start()
+            Me.ControlBox = False
+            Me.PanelEnDeCrypt.Enabled = False
+            NumberOfFiles = 0
+            BWEnCrypt.RunWorkerAsync()
+        End If
+    End Sub
+
+    Private Sub BWEnCrypt_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWEnCrypt.DoWork
+        CancelAction = False
+        Dim DI As New IO.DirectoryInfo(txtFolderPath.Text)
+        If DI.Exists Then
+            For Each F As IO.FileInfo In DI.GetFiles
+                Dim strright As String = RightChar(F.FullName, 8)
+                If strright = ".encrypt" Then
+                    lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted."
+                    Continue For
+                End If
+                strFileToEncrypt = F.FullName
+                strOutputEncrypt = strFileToEncrypt
+                lblNameFileToEnCrypt.Text = strOutputEncrypt
+                strOutputEncrypt = strOutputEncrypt.Replace("."c, "_"c)
+                lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt"
+                Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
+                Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
+                EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionEncrypt)
+                If CancelAction = True Then
+                    BWEnCrypt.CancelAsync()
+                    lblNameFileDestinationToEnCrypt.Text = ""
+                    lblNameFileToEnCrypt.Text = ""
+                    Exit For
+                End If
+                NumberOfFiles += 1
+                lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource
+            Next
+
+
+            For Each S As IO.DirectoryInfo In DI.GetDirectories
+                For Each F As IO.FileInfo In S.GetFiles
+                    Dim strright As String = RightChar(F.FullName, 8)
+                    If strright = ".encrypt" Then
+                        lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted."
+                        Continue For
+                    End If
+                    strFileToEncrypt = F.FullName
+                    strOutputEncrypt = strFileToEncrypt
+                    lblNameFileToEnCrypt.Text = strOutputEncrypt
+                    strOutputEncrypt = strOutputEncrypt.Replace("."c, "_"c)
+                    lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt"
+                    Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
+                    Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
+                    EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionEncrypt)
+                    If CancelAction = True Then
+                        BWEnCrypt.CancelAsync()
+                        lblNameFileDestinationToEnCrypt.Text = ""
+                        lblNameFileToEnCrypt.Text = ""
+                        Exit For
+                    End If
+                    NumberOfFiles += 1
+                    lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource
+                Next
+            Next
+        End If
+    End Sub
+
+    Private Sub BWEnCrypt_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWEnCrypt.RunWorkerCompleted
+        If CancelAction = True Then
+            lblMessagesInfo.Text = "Decrypting cancel by user."
+        Else
+            lblMessagesInfo.Text = "Encryption Complete."
+        End If
+        lblNameFileDestinationToEnCrypt.Text = ""
+        lblNameFileToEnCrypt.Text = ""
+        Me.ControlBox = True
+        Me.PanelEnDeCrypt.Enabled = True
+    End Sub
+
+    Private Sub btnDecrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDecrypt.Click
+        If txtFolderPath.Text = "" Then
+            MsgBox("Please choose a folder...")
+        ElseIf txtPassEncryptDecrypt.Text = "" Then
+            MsgBox("Please enter decrypt password.")
+        ElseIf My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
+
+            Dim path As String = txtFolderPath.Text
+            Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(path)
+            dirInfo.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+
+            IO.File.SetAccessControl(path, dirInfo)
+
+            Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+            Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+
+
+            Me.ThreadCheckFilesOnFolder = New Threading.Thread(New Threading.ThreadStart(AddressOf BeginCheckFiles))
+            Me.ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
+            Me.ThreadCheckFilesOnFolder.Start()
+            me.ControlBox = False
+            me.PanelEnDeCrypt.Enabled = False
+            NumberOfFiles = 0
+            BWDecrypt.RunWorkerAsync()
+        End If
+    End Sub
+
+    Private Sub BWDecrypt_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWDecrypt.DoWork
+        CancelAction = False
+        Dim DI As New IO.DirectoryInfo(txtFolderPath.Text)
+        If DI.Exists Then
+            For Each F As IO.FileInfo In DI.GetFiles
+                Dim strright As String = RightChar(F.FullName, 8)
+                If strright <> ".encrypt" Then
+                    lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted."
+                    Continue For
+                End If
+                strFileToEncrypt = F.FullName
+                strOutputEncrypt = strFileToEncrypt
+                lblNameFileToEnCrypt.Text = strOutputEncrypt
+                strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
+                strOutputEncrypt = strOutputEncrypt.Replace("_"c, "."c)
+                lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt
+                Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
+                Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
+                EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionDecrypt)
+                If CancelAction = True Then
+                    BWDecrypt.CancelAsync()
+                    lblNameFileDestinationToEnCrypt.Text = ""
+                    lblNameFileToEnCrypt.Text = ""
+                    Exit For
+                End If
+                NumberOfFiles += 1
+                lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource
+            Next
+            For Each S As IO.DirectoryInfo In DI.GetDirectories
+                For Each F As IO.FileInfo In S.GetFiles
+                    Dim strright As String = RightChar(F.FullName, 8)
+                    If strright <> ".encrypt" Then
+                        lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted."
+                        Continue For
+                    End If
+                    strFileToEncrypt = F.FullName
+                    strOutputEncrypt = strFileToEncrypt
+                    lblNameFileToEnCrypt.Text = strOutputEncrypt
+                    strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
+                    strOutputEncrypt = strOutputEncrypt.Replace("_"c, "."c)
+                    lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt
+                    Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
+                    Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
+                    EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionDecrypt)
+                    If CancelAction = True Then
+                        BWDecrypt.CancelAsync()
+                        lblNameFileDestinationToEnCrypt.Text = ""
+                        lblNameFileToEnCrypt.Text = ""
+                        Exit For
+                    End If
+                    NumberOfFiles += 1
+                    lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource
+                Next
+            Next
+        End If
+    End Sub
+
+    Private Sub BWDecrypt_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWDecrypt.RunWorkerCompleted
+        If CancelAction = True Then
+            lblMessagesInfo.Text = "Decrypting cancel by user."
+        Else
+            lblMessagesInfo.Text = "Decryption Complete."
+        End If
+        lblNameFileDestinationToEnCrypt.Text = ""
+        lblNameFileToEnCrypt.Text = ""
+        Me.ControlBox = True
+        Me.PanelEnDeCrypt.Enabled = True
+    End Sub
+
+    Private Sub btnLockFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLockFolder.Click
+        If txtFolderPath.Text = "" Then
+            MsgBox("Please choose a folder...")
+        Else
+            Dim path As String = txtFolderPath.Text
+            If My.Computer.FileSystem.DirectoryExists(path) Then
+
+                Shell("attrib.exe +s +h +a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+                Shell("attrib.exe +s +h +a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+
+                Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(txtFolderPath.Text)
+
+                dirInfo.AddAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+
+                IO.File.SetAccessControl(txtFolderPath.Text, dirInfo)
+                lblMessagesInfo.Text = "Folder locked."
+            End If
+        End If
+    End Sub
+
+    Private Sub btnUnlockFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnlockFolder.Click
+        If txtFolderPath.Text = "" Then
+            MsgBox("Please choose a folder...")
+        Else
+            Dim path As String = txtFolderPath.Text
+            If My.Computer.FileSystem.DirectoryExists(path) Then
+
+                Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(path)
+                dirInfo.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+
+                IO.File.SetAccessControl(path, dirInfo)
+
+                Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+                Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+
+                lblMessagesInfo.Text = "Folder unlocked."
+            End If
+        End If
+    End Sub
+
+
+    Private Sub btnBrowseFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseFolder.Click
+        CancelAction = False
+        FBD.ShowDialog()
+        txtFolderPath.Text = FBD.SelectedPath
+        Me.ThreadCheckFilesOnFolder = New Threading.Thread(New Threading.ThreadStart(AddressOf BeginCheckFiles))
+        Me.ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
+        Me.ThreadCheckFilesOnFolder.Start()
+
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        CancelAction = True
+        Me.PanelEnDeCrypt.Enabled = True
+        Me.ControlBox = True
+    End Sub
+
+    Private Sub BeginCheckFiles()
+        If My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
+            Me.PanelEnDeCrypt.Enabled = False
+
+
+            lblMessagesInfo.Text = "Checking files. Please wait..."
+            Dim path As String = txtFolderPath.Text
+            If txtFolderPath.Text = "" Then
+                Exit Sub
+            End If
+
+            Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(path)
+            dirInfo.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+            IO.File.SetAccessControl(path, dirInfo)
+
+            filessource = CStr(My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count)
+            lblNumberOfFiles.Text = "Files founded: " & filessource
+            lblMessagesInfo.Text = "Files checked complete."
+            Me.PanelEnDeCrypt.Enabled = True
+        Else
+            MsgBox("Must select folder.")
+        End If
+    End Sub
+
+    Private Sub txtPassEncryptDecrypt2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPassEncryptDecrypt2.TextChanged
+        If txtPassEncryptDecrypt.Text = txtPassEncryptDecrypt2.Text Then
+            lblInfoPassword.ForeColor = System.Drawing.Color.Red
+            lblInfoPassword.Text = "Encrypt - Descrypt Key (match)"
+            btnEncrypt.Enabled = True
+            btnDecrypt.Enabled = True
+        Else
+            lblInfoPassword.ForeColor = System.Drawing.Color.DarkGreen
+            lblInfoPassword.Text = "Encrypt - Descrypt Key"
+            btnEncrypt.Enabled = False
+            btnDecrypt.Enabled = False
+        End If
+    End Sub
+
+    Private Sub txtPassEncryptDecrypt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPassEncryptDecrypt.TextChanged
+        If txtPassEncryptDecrypt.Text = txtPassEncryptDecrypt2.Text Then
+            lblInfoPassword.ForeColor = System.Drawing.Color.Red
+            lblInfoPassword.Text = "Encrypt - Descrypt Key (match)"
+            btnEncrypt.Enabled = True
+            btnDecrypt.Enabled = True
+        Else
+            lblInfoPassword.ForeColor = System.Drawing.Color.DarkGreen
+            lblInfoPassword.Text = "Encrypt - Descrypt Key"
+            btnEncrypt.Enabled = False
+            btnDecrypt.Enabled = False
+        End If
+    End Sub
+
+    Public Function RightChar(ByVal value As String, ByVal length As Integer) As String
+        Return value.Substring(value.Length - length)
+    End Function
+
+    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
+    End Sub
+End Class

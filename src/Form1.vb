@@ -1,0 +1,572 @@
+Imports System.IO
+Imports System.Security.Cryptography
+
+
+Public Class Form1
+    Private strFileToEncrypt As String
+    Private strFileToDecrypt As String
+    Private strOutputEncrypt As String
+    Private strOutputDecrypt As String
+    Private fsInput As FileStream
+    Private fsOutput As FileStream
+    Private ThreadCheckFilesOnFolder As System.Threading.Thread
+    Private CancelAction As Boolean
+    Private filessource As Integer = 0
+    Private NumberOfFiles As Double
+    Private csCryptoStream As CryptoStream
+
+    Private Enum CryptoAction
+        ActionEncrypt = 1
+        ActionDecrypt = 2
+    End Enum
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Form.CheckForIllegalCrossThreadCalls = False
+
+        Me.Text = "Encrypt - Decrypt Files " & My.Application.Info.Version.ToString
+
+        Me.Show()
+    End Sub
+
+    Private Function CreateKey(ByVal strPassword As String) As Byte()
+        ''SHA hash is twice as big as AES key so cut in half
+        Dim chrData As Char() = strPassword.ToCharArray
+        Dim bytDataToHash(chrData.GetUpperBound(0)) As Byte
+
+        ''Loop through characters and convert them to bytes
+        For i = 0 To chrData.GetUpperBound(0)
+            bytDataToHash(i) = CByte(Asc(chrData(i)))
+        Next
+
+        ''SHA512 returns 512 bit hash value. The first 256 bits are our key
+        Dim SHA512 As New SHA512Managed
+
+        Dim bytResult As Byte() = SHA512.ComputeHash(bytDataToHash)
+
+        Dim bytKey(31) As Byte
+
+        ''Hash is too large for key - Need to resize it
+        For i = 0 To 31
+            bytKey(i) = bytResult(i)
+        Next
+
+        Return bytKey
+
+    End Function
+
+    Private Function CreateIV(ByVal strPassword As String) As Byte()
+        Dim chrData As Char() = strPassword.ToCharArray
+        Dim bytDataToHash(chrData.GetUpperBound(0)) As Byte
+
+        ''Loop through characters and convert them to bytes
+        For i = 0 To chrData.GetUpperBound(0)
+            bytDataToHash(i) = CByte(Asc(chrData(i)))
+        Next
+
+        ''SHA512 returns 512 bit hash value
+        Dim SHA512 As New SHA512Managed
+
+        Dim bytResult As Byte() = SHA512.ComputeHash(bytDataToHash)
+
+        ''This is our IV
+        Dim bytIV(15) As Byte
+
+        ''Grab the 128 bits (16 bytes) that follow the key bytes
+        ''for our IV
+        For i = 32 To 47
+            bytIV(i - 32) = bytResult(i)
+        Next
+
+        Return bytIV
+
+    End Function
+
+    ''we must create and IV from the password. An IV of 1234567890123456 would not create the same encrypted file as an IV of 2345678901234561
+    Private Sub EncryptOrDecryptFile(ByVal strInputFile As String, ByVal strOutputFile As String, ByVal bytKey As Byte(), ByVal bytIV As Byte(), ByVal Direction As CryptoAction)
+        Dim fiDeleteFile As System.IO.FileInfo
+
+        Dim fiDeleteFileDecrypt As System.IO.FileInfo
+
+        Dim fiDeleteFileEncrypt As System.IO.FileInfo
+
+
+        Try 'Try to open the input and output files
+            fsInput = New FileStream(strInputFile, FileMode.Open, FileAccess.Read)
+
+            fsOutput = New FileStream(strOutputFile, FileMode.OpenOrCreate, FileAccess.Write)
+            fsOutput.SetLength(0) 'Delete everything in the file if anything already exists.
+
+            'We use these two variables to monitor progress
+            Dim bytBuffer(4096) As Byte
+            Dim lngBytesProcessed As Long = 0
+            Dim lngFileLength As Long = fsInput.Length
+            Dim intBytesInCurrentBlock As Integer
+
+            'Initialize our Crypto objects
+            Dim CSP As New RijndaelManaged
+
+            pbStatus.Value = 0
+            pbStatus.Maximum = 100
+
+
+            Select Case Direction
+                Case CryptoAction.ActionEncrypt
+                    csCryptoStream = New CryptoStream(fsOutput, CSP.CreateEncryptor(bytKey, bytIV), CryptoStreamMode.Write)
+                Case CryptoAction.ActionDecrypt
+                    csCryptoStream = New CryptoStream(fsOutput, CSP.CreateDecryptor(bytKey, bytIV), CryptoStreamMode.Write)
+            End Select
+            'Read file with FileStream, encrypt with CryptoStream
+
+            'Loop through the file until EOF
+            While lngBytesProcessed < lngFileLength
+
+                'Read a block of bytes from the input file
+                intBytesInCurrentBlock = fsInput.Read(bytBuffer, 0, 4096)
+
+                'Pass bytes to cryptostream (encrypts then writes to output FileStream)
+                csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
+
+                lngBytesProcessed = lngBytesProcessed + CLng(intBytesInCurrentBlock)
+                pbStatus.Value = CInt(lngBytesProcessed / lngFileLength * 100)
+
+            End While
+            'The file is now encrypted.
+            csCryptoStream.Close()
+            fsInput.Close()
+            fsOutput.Close()
+
+            If Direction = CryptoAction.ActionEncrypt Then
+                'Delete unencrypted input file
+                fiDeleteFileEncrypt = New FileInfo(strFileToEncrypt)
+                fiDeleteFileEncrypt.Delete()
+            End If
+
+            If Direction = CryptoAction.ActionDecrypt Then
+                'Delete encrypted input file
+                fiDeleteFileDecrypt = New FileInfo(strInputFile)
+                fiDeleteFileDecrypt.Delete()
+            End If
+            Dim punctuation As String = vbCrLf
+            If Direction = CryptoAction.ActionEncrypt Then
+                lblMessagesInfo.Text = "Encryption Complete. Total bytes processed = " & lngBytesProcessed.ToString
+                pbStatus.Value = 0
+            Else
+                lblMessagesInfo.Text = "Decryption Complete. Total bytes processed = " & lngBytesProcessed.ToString
+                pbStatus.Value = 0
+
+            End If
+
+        Catch ioEx As Exception When Err.Number = 53
+            'This code runs if the file isn't found
+            lblMessagesInfo.Text = "Please check to make sure the path and filename are correct and if the file exists."
+
+        Catch ex As Exception
+
+            fsInput.Close()
+            fsOutput.Close()
+
+            If Direction = CryptoAction.ActionDecrypt Then
+                'Delete encrypted input file
+                fiDeleteFileDecrypt = New FileInfo(lblNameFileToEnCrypt.Text)
+                fiDeleteFileDecrypt.Delete()
+                pbStatus.Value = 0
+                lblNameFileToEnCrypt.Text = ""
+            Else
+                'Delete unencrypted input file
+                fiDeleteFile = New FileInfo(lblNameFileToEnCrypt.Text)
+                fiDeleteFile.Delete()
+                pbStatus.Value = 0
+                lblNameFileToEnCrypt.Text = ""
+                lblMessagesInfo.Text = "This file cannot be encrypted."
+
+            End If
+
+        End Try
+
+    End Sub
+
+    Private Sub btnEncrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEncrypt.Click
+        'Make sure the folder and the password aren't empty
+        If txtFolderPath.Text = "" Then
+            MsgBox("Please choose a folder", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+        If txtPassEncryptDecrypt.Text = "" Then
+            MsgBox("Please enter encrypt password", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+
+        If My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
+
+            ThreadCheckFilesOnFolder = New System.Threading.Thread(AddressOf BeginCheckFiles)
+            ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
+            ThreadCheckFilesOnFolder.Start()
+
+            ControlBox = False
+            PanelEnDeCrypt.Enabled = False
+            NumberOfFiles = 0.0
+
+            BWEnCrypt.RunWorkerAsync()
+
+
+        End If
+    End Sub
+
+    Private Sub BWEnCrypt_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWEnCrypt.DoWork
+
+        CancelAction = False
+
+        Dim DirInfo As New IO.DirectoryInfo(txtFolderPath.Text)
+
+        If DirInfo.Exists Then
+
+            For Each F As IO.FileInfo In DirInfo.GetFiles 'return the files for encrypt and rename.
+                Dim Dest As String = ""
+
+                Dest = RightChar(F.FullName, 8)
+
+                If Dest = ".encrypt" Then
+
+                    lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted."
+
+                Else
+                    strFileToEncrypt = F.FullName
+
+                    strOutputEncrypt = strFileToEncrypt
+                    lblNameFileToEnCrypt.Text = strOutputEncrypt
+                    strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace(".", "_"))
+                    lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt"
+
+                    Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
+                    Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
+
+
+                    EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
+                    If CancelAction Then
+                        BWEnCrypt.CancelAsync()
+                        lblNameFileDestinationToEnCrypt.Text = ""
+                        lblNameFileToEnCrypt.Text = ""
+                        Exit For
+                    End If
+
+                    NumberOfFiles = NumberOfFiles + 1
+                    lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource
+                End If
+            Next
+
+            For Each SD As IO.DirectoryInfo In DirInfo.GetDirectories
+                For Each F As IO.FileInfo In SD.GetFiles 'return the files for encrypt and rename.
+                    Dim Dest As String = ""
+
+                    Dest = RightChar(F.FullName, 8)
+
+                    If Dest = ".encrypt" Then
+
+                        lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted."
+
+                    Else
+
+                        strFileToEncrypt = F.FullName
+                        strOutputEncrypt = strFileToEncrypt
+                        lblNameFileToEnCrypt.Text = strOutputEncrypt
+                        strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace(".", "_"))
+                        lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt"
+
+                        Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
+                        Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
+
+                        EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
+
+                        If CancelAction Then
+                            BWEnCrypt.CancelAsync()
+                            lblNameFileDestinationToEnCrypt.Text = ""
+                            lblNameFileToEnCrypt.Text = ""
+                            Exit For
+                        End If
+
+                        NumberOfFiles = NumberOfFiles + 1
+                        lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource
+                    End If
+                Next
+            Next
+        End If
+    End Sub
+
+    Private Sub BWEnCrypt_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWEnCrypt.RunWorkerCompleted
+        If CancelAction = True Then
+            lblMessagesInfo.Text = "Decrypting cancel by user."
+        Else
+
+            lblMessagesInfo.Text = "Encryption Complete."
+
+        End If
+        lblNameFileDestinationToEnCrypt.Text = ""
+        lblNameFileToEnCrypt.Text = ""
+        ControlBox = True
+        PanelEnDeCrypt.Enabled = True
+    End Sub
+
+    Private Sub btnDecrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDecrypt.Click
+        ''Make sure the folder and the password aren't empty
+
+        If txtFolderPath.Text = "" Then
+            MsgBox("Please choose a folder...", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+
+        If txtPassEncryptDecrypt.Text = "" Then
+            MsgBox("Please enter decrypt password.", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+
+        If My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
+
+            Dim strPath = txtFolderPath.Text
+            Dim ac As System.Security.AccessControl.FileSystemSecurity = IO.File.GetAccessControl(strPath)
+            ac.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+            IO.File.SetAccessControl(strPath, ac)
+
+            Shell("attrib.exe -s -h -a """ & txtFolderPath.Text & """", AppWinStyle.Hide)
+            Shell("attrib.exe -s -h -a """ & txtFolderPath.Text & """", AppWinStyle.Hide)
+
+            ThreadCheckFilesOnFolder = New System.Threading.Thread(AddressOf BeginCheckFiles)
+            ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
+            ThreadCheckFilesOnFolder.Start()
+
+            ControlBox = False
+            PanelEnDeCrypt.Enabled = False
+            NumberOfFiles = 0.0
+
+
+            BWDecrypt.RunWorkerAsync()
+        End If
+
+
+    End Sub
+
+    Private Sub BWDecrypt_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWDecrypt.DoWork
+
+        CancelAction = False
+
+        Dim DirInfo As New IO.DirectoryInfo(txtFolderPath.Text)
+
+        If DirInfo.Exists Then
+
+            For Each F As IO.FileInfo In DirInfo.GetFiles 'return the files for decrypt and rename.
+                Dim Dest As String = ""
+
+                Dest = RightChar(F.FullName, 8)
+
+                If Dest <> ".encrypt" Then
+
+                    lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted."
+
+                Else
+                    strFileToEncrypt = F.FullName
+
+                    strOutputEncrypt = strFileToEncrypt
+
+                    lblNameFileToEnCrypt.Text = strOutputEncrypt
+                    strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
+                    strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
+                    lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt
+
+                    Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
+                    Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
+
+                    EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
+
+                    If CancelAction Then
+                        BWDecrypt.CancelAsync()
+                        lblNameFileDestinationToEnCrypt.Text = ""
+                        lblNameFileToEnCrypt.Text = ""
+                        Exit For
+                    End If
+
+                    NumberOfFiles = NumberOfFiles + 1
+                    lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource
+
+                End If
+            Next
+
+            For Each SD As IO.DirectoryInfo In DirInfo.GetDirectories 'Check if exists directories on the folder main.
+
+                For Each F As IO.FileInfo In SD.GetFiles 'return the files for decrypt and rename.
+
+                    Dim Dest As String = ""
+
+                    Dest = RightChar(F.FullName, 8)
+
+                    If Dest <> ".encrypt" Then
+
+                        lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted."
+
+                    Else
+
+                        strFileToEncrypt = F.FullName
+                        strOutputEncrypt = strFileToEncrypt
+                        lblNameFileToEnCrypt.Text = strOutputEncrypt
+                        strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
+                        strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
+                        lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt
+                        Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
+                        Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
+
+
+                        EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
+
+                        If CancelAction Then
+                            BWDecrypt.CancelAsync()
+                            lblNameFileDestinationToEnCrypt.Text = ""
+                            lblNameFileToEnCrypt.Text = ""
+                            Exit For
+                        End If
+                        NumberOfFiles = NumberOfFiles + 1
+                        lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource
+                    End If
+                Next
+            Next
+        End If
+    End Sub
+
+    Private Sub BWDecrypt_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWDecrypt.RunWorkerCompleted
+        If CancelAction = True Then
+            lblMessagesInfo.Text = "Decrypting cancel by user."
+        Else
+
+            lblMessagesInfo.Text = "Decryption Complete."
+
+        End If
+
+        lblNameFileDestinationToEnCrypt.Text = ""
+        lblNameFileToEnCrypt.Text = ""
+        ControlBox = True
+        PanelEnDeCrypt.Enabled = True
+    End Sub
+
+    Private Sub btnLockFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If txtFolderPath.Text = "" Then
+            MsgBox("Please choose a folder...", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+
+        Dim strPath = txtFolderPath.Text
+        If My.Computer.FileSystem.DirectoryExists(strPath) Then
+
+            Shell("attrib.exe +s +h +a """ & txtFolderPath.Text & """", AppWinStyle.Hide)
+            Shell("attrib.exe +s +h +a """ & txtFolderPath.Text & """", AppWinStyle.Hide)
+
+            Dim ac As System.Security.AccessControl.FileSystemSecurity = IO.File.GetAccessControl(txtFolderPath.Text)
+            ac.AddAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+
+            IO.File.SetAccessControl(txtFolderPath.Text, ac)
+            lblMessagesInfo.Text = "Folder locked."
+
+        Else
+        End If
+    End Sub
+
+    Private Sub btnUnlockFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If txtFolderPath.Text = "" Then
+            MsgBox("Please choose a folder...", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+        Dim strPath = txtFolderPath.Text
+        If My.Computer.FileSystem.DirectoryExists(strPath) Then
+
+            Dim ac As System.Security.AccessControl.FileSystemSecurity = IO.File.GetAccessControl(strPath)
+            ac.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+            IO.File.SetAccessControl(strPath, ac)
+
+            Shell("attrib.exe -s -h -a """ & txtFolderPath.Text & """", AppWinStyle.Hide)
+            Shell("attrib.exe -s -h -a """ & txtFolderPath.Text & """", AppWinStyle.Hide)
+            lblMessagesInfo.Text = "Folder unlocked."
+
+        Else
+        End If
+    End Sub
+    Private Sub btnBrowseFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseFolder.Click
+
+        CancelAction = False
+        FBD.ShowDialog()
+
+        txtFolderPath.Text = FBD.SelectedPath
+
+        ThreadCheckFilesOnFolder = New System.Threading.Thread(AddressOf BeginCheckFiles)
+        ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
+        ThreadCheckFilesOnFolder.Start()
+
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        CancelAction = True
+        PanelEnDeCrypt.Enabled = True
+        ControlBox = True
+    End Sub
+
+    Private Sub BeginCheckFiles()
+        If My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
+            Dim strPath As String
+
+            PanelEnDeCrypt.Enabled = False
+            lblMessagesInfo.Text = "Checking files. Please wait..."
+
+            strPath = txtFolderPath.Text
+
+            If txtFolderPath.Text = "" Then
+                Exit Sub
+            End If
+
+            Dim ac As System.Security.AccessControl.FileSystemSecurity = IO.File.GetAccessControl(strPath)
+            ac.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+            IO.File.SetAccessControl(strPath, ac)
+
+            filessource = CStr(My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count)
+
+            lblNumberOfFiles.Text = "Files founded: " & filessource
+            lblMessagesInfo.Text = "Files checked complete."
+
+
+            PanelEnDeCrypt.Enabled = True
+
+        Else
+            MsgBox("Must select folder.", MsgBoxStyle.OkOnly)
+        End If
+    End Sub
+
+    Private Sub txtPassEncryptDecrypt2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPassEncryptDecrypt2.TextChanged
+        If txtPassEncryptDecrypt.Text = txtPassEncryptDecrypt2.Text Then
+            lblInfoPassword.ForeColor = Color.Red
+            lblInfoPassword.Text = "Encrypt - Descrypt Key (match)"
+            btnEncrypt.Enabled = True
+            btnDecrypt.Enabled = True
+
+        Else
+            lblInfoPassword.ForeColor = Color.DarkGreen
+            lblInfoPassword.Text = "Encrypt - Descrypt Key"
+            btnEncrypt.Enabled = False
+            btnDecrypt.Enabled = False
+
+        End If
+    End Sub
+
+
+    Private Sub txtPassEncryptDecrypt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPassEncryptDecrypt.TextChanged
+        If txtPassEncryptDecrypt.Text = txtPassEncryptDecrypt2.Text Then
+            lblInfoPassword.ForeColor = Color.Red
+            lblInfoPassword.Text = "Encrypt - Descrypt Key (match)"
+            btnEncrypt.Enabled = True
+            btnDecrypt.Enabled = True
+        Else
+            lblInfoPassword.ForeColor = Color.DarkGreen
+            lblInfoPassword.Text = "Encrypt - Descrypt Key"
+            btnEncrypt.Enabled = False
+            btnDecrypt.Enabled = False
+        End If
+    End Sub
+
+    'Function to return the right string based on the length given by the user.
+    Function RightChar(ByVal value As String, ByVal length As Integer) As String
+        Return value.Substring(value.Length - length)
+    End Function
+End Class

@@ -1,0 +1,72 @@
+Imports System.IO
+Imports System.Threading
+Public Class FrmEncryptDecrypt
+    Dim LstFiles As New List(Of FileInfo)
+    Dim EncryptDecryptFiles As New ClsEncryptDecryptFiles("VB.NET")
+    Private Sub ToolStripFolder_Click(sender As Object, e As EventArgs) Handles ToolStripFolder.Click
+        Dim FileOpen As New OpenFileDialog
+        FileOpen.Multiselect = True
+        FileOpen.Filter = "Application|*.exe|Icon|*.ico|Image|*.jpg"
+        If FileOpen.ShowDialog() = DialogResult.OK Then
+            For Each FileItem As String In FileOpen.FileNames
+                Dim infoFIleItem = New FileInfo(FileItem)
+                LstFiles.Add(infoFIleItem)
+                CheckedListBoxListFiles.Items.Add(infoFIleItem.Name)
+            Next
+            LblCountFile.Text = "عدد الملفات: " & LstFiles.Count
+        End If
+    End Sub
+
+    Private Sub ToolStripButtonEncrypt_Click(sender As Object, e As EventArgs) Handles ToolStripButtonEncrypt.Click
+        Dim Thr As New Thread(AddressOf Encrypt)
+        Thr.Start()
+    End Sub
+
+    Private Sub ToolStripDecrypt_Click(sender As Object, e As EventArgs) Handles ToolStripDecrypt.Click
+        Dim Thr As New Thread(AddressOf Decrypt)
+        Thr.Start()
+    End Sub
+
+    Private Sub FrmEncryptDecrypt_Load(sender As Object, e As EventArgs) Handles Me.Load
+        CheckForIllegalCrossThreadCalls = False
+    End Sub
+
+    Public Sub Encrypt()
+        ToolStripButtonEncrypt.Enabled = False
+        ToolStripDecrypt.Enabled = True
+        For i As Integer = 0 To LstFiles.Count - 1
+            Try
+                Dim GetByte() As Byte = EncryptDecryptFiles.Encryption(LstFiles(i).FullName)
+                If GetByte.Length > 0 Then
+                    My.Computer.FileSystem.WriteAllBytes(LstFiles(i).FullName, GetByte, False)
+                    CheckedListBoxListFiles.SetItemCheckState(i, CheckState.Checked)
+                    CheckedListBoxListFiles.SetSelected(i, True)
+                End If
+            Catch ex As Exception
+            End Try
+            Thread.Sleep(100)
+        Next
+    End Sub
+
+    Public Sub Decrypt()
+        ToolStripButtonEncrypt.Enabled = True
+        ToolStripDecrypt.Enabled = False
+        For i As Integer = 0 To LstFiles.Count - 1
+            Try
+                Dim GetByte() As Byte = EncryptDecryptFiles.Decryption(LstFiles(i).FullName)
+                If GetByte.Length > 0 Then
+                    My.Computer.FileSystem.WriteAllBytes(LstFiles(i).FullName, GetByte, False)
+                    CheckedListBoxListFiles.SetItemCheckState(i, CheckState.Checked)
+                    CheckedListBoxListFiles.SetSelected(i, True)
+                End If
+            Catch ex As Exception
+
+            End Try
+            Thread.Sleep(100)
+        Next
+    End Sub
+
+    Private Sub CheckedListBoxListFiles_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CheckedListBoxListFiles.SelectedIndexChanged
+
+    End Sub
+End Class
