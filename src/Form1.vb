@@ -166,14 +166,14 @@ Public Class Form1
             fsOutput.Close()
 
             If Direction = CryptoAction.ActionDecrypt Then
-                'Delete encrypted input file
-                fiDeleteFileDecrypt = New FileInfo(lblNameFileToEnCrypt.Text)
+                'Delete the half-written decrypted output file
+                fiDeleteFileDecrypt = New FileInfo(lblNameFileDestinationToEnCrypt.Text)
                 fiDeleteFileDecrypt.Delete()
                 pbStatus.Value = 0
                 lblNameFileToEnCrypt.Text = ""
             Else
-                'Delete unencrypted input file
-                fiDeleteFile = New FileInfo(lblNameFileToEnCrypt.Text)
+                'Delete the half-written encrypted output file
+                fiDeleteFile = New FileInfo(lblNameFileDestinationToEnCrypt.Text)
                 fiDeleteFile.Delete()
                 pbStatus.Value = 0
                 lblNameFileToEnCrypt.Text = ""
@@ -496,6 +496,14 @@ Public Class Form1
         ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
         ThreadCheckFilesOnFolder.Start()
 
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        txtFolderPath.Text = ""
+        txtPassEncryptDecrypt.Text = ""
+        txtPassEncryptDecrypt2.Text = ""
+        lblMessagesInfo.Text = ""
+        lblNumberOfFiles.Text = ""
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
