@@ -392,10 +392,10 @@ Public Class Folder
 
     Private Sub BeginCheckFiles()
         If My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
-            Me.PanelEnDeCrypt.Enabled = False
+            Invoke(Sub() Me.PanelEnDeCrypt.Enabled = False)
 
 
-            lblMessagesInfo.Text = "Checking files. Please wait..."
+            Invoke(Sub() lblMessagesInfo.Text = "Checking files. Please wait...")
             Dim path As String = txtFolderPath.Text
             If txtFolderPath.Text = "" Then
                 Exit Sub
@@ -406,9 +406,9 @@ Public Class Folder
             IO.File.SetAccessControl(path, dirInfo)
 
             filessource = CStr(My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count)
-            lblNumberOfFiles.Text = "Files founded: " & filessource
-            lblMessagesInfo.Text = "Files checked complete."
-            Me.PanelEnDeCrypt.Enabled = True
+            Invoke(Sub() lblNumberOfFiles.Text = "Files founded: " & filessource)
+            Invoke(Sub() lblMessagesInfo.Text = "Files checked complete.")
+            Invoke(Sub() Me.PanelEnDeCrypt.Enabled = True)
         Else
             MsgBox("Must select folder.")
         End If

@@ -105,8 +105,8 @@ Public Class Form1
             'Initialize our Crypto objects
             Dim CSP As New RijndaelManaged
 
-            pbStatus.Value = 0
-            pbStatus.Maximum = 100
+            Invoke(Sub() pbStatus.Value = 0)
+            Invoke(Sub() pbStatus.Maximum = 100)
 
 
             Select Case Direction
@@ -127,7 +127,7 @@ Public Class Form1
                 csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
 
                 lngBytesProcessed = lngBytesProcessed + CLng(intBytesInCurrentBlock)
-                pbStatus.Value = CInt(lngBytesProcessed / lngFileLength * 100)
+                Invoke(Sub() pbStatus.Value = CInt(lngBytesProcessed / lngFileLength * 100))
 
             End While
             'The file is now encrypted.
@@ -148,17 +148,17 @@ Public Class Form1
             End If
             Dim punctuation As String = vbCrLf
             If Direction = CryptoAction.ActionEncrypt Then
-                lblMessagesInfo.Text = "Encryption Complete. Total bytes processed = " & lngBytesProcessed.ToString
-                pbStatus.Value = 0
+                Invoke(Sub() lblMessagesInfo.Text = "Encryption Complete. Total bytes processed = " & lngBytesProcessed.ToString)
+                Invoke(Sub() pbStatus.Value = 0)
             Else
-                lblMessagesInfo.Text = "Decryption Complete. Total bytes processed = " & lngBytesProcessed.ToString
-                pbStatus.Value = 0
+                Invoke(Sub() lblMessagesInfo.Text = "Decryption Complete. Total bytes processed = " & lngBytesProcessed.ToString)
+                Invoke(Sub() pbStatus.Value = 0)
 
             End If
 
         Catch ioEx As Exception When Err.Number = 53
             'This code runs if the file isn't found
-            lblMessagesInfo.Text = "Please check to make sure the path and filename are correct and if the file exists."
+            Invoke(Sub() lblMessagesInfo.Text = "Please check to make sure the path and filename are correct and if the file exists.")
 
         Catch ex As Exception
 
@@ -169,15 +169,15 @@ Public Class Form1
                 'Delete the half-written decrypted output file
                 fiDeleteFileDecrypt = New FileInfo(lblNameFileDestinationToEnCrypt.Text)
                 fiDeleteFileDecrypt.Delete()
-                pbStatus.Value = 0
-                lblNameFileToEnCrypt.Text = ""
+                Invoke(Sub() pbStatus.Value = 0)
+                Invoke(Sub() lblNameFileToEnCrypt.Text = "")
             Else
                 'Delete the half-written encrypted output file
                 fiDeleteFile = New FileInfo(lblNameFileDestinationToEnCrypt.Text)
                 fiDeleteFile.Delete()
-                pbStatus.Value = 0
-                lblNameFileToEnCrypt.Text = ""
-                lblMessagesInfo.Text = "This file cannot be encrypted."
+                Invoke(Sub() pbStatus.Value = 0)
+                Invoke(Sub() lblNameFileToEnCrypt.Text = "")
+                Invoke(Sub() lblMessagesInfo.Text = "This file cannot be encrypted.")
 
             End If
 
@@ -227,15 +227,15 @@ Public Class Form1
 
                 If Dest = ".encrypt" Then
 
-                    lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted."
+                    Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted.")
 
                 Else
                     strFileToEncrypt = F.FullName
 
                     strOutputEncrypt = strFileToEncrypt
-                    lblNameFileToEnCrypt.Text = strOutputEncrypt
+                    Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
                     strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace(".", "_"))
-                    lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt"
+                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt")
 
                     Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
@@ -244,13 +244,13 @@ Public Class Form1
                     EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
                     If CancelAction Then
                         BWEnCrypt.CancelAsync()
-                        lblNameFileDestinationToEnCrypt.Text = ""
-                        lblNameFileToEnCrypt.Text = ""
+                        Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
+                        Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                         Exit For
                     End If
 
                     NumberOfFiles = NumberOfFiles + 1
-                    lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource
+                    Invoke(Sub() lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource)
                 End If
             Next
 
@@ -262,15 +262,15 @@ Public Class Form1
 
                     If Dest = ".encrypt" Then
 
-                        lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted."
+                        Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted.")
 
                     Else
 
                         strFileToEncrypt = F.FullName
                         strOutputEncrypt = strFileToEncrypt
-                        lblNameFileToEnCrypt.Text = strOutputEncrypt
+                        Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
                         strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace(".", "_"))
-                        lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt"
+                        Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt")
 
                         Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                         Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
@@ -279,13 +279,13 @@ Public Class Form1
 
                         If CancelAction Then
                             BWEnCrypt.CancelAsync()
-                            lblNameFileDestinationToEnCrypt.Text = ""
-                            lblNameFileToEnCrypt.Text = ""
+                            Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
+                            Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                             Exit For
                         End If
 
                         NumberOfFiles = NumberOfFiles + 1
-                        lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource
+                        Invoke(Sub() lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource)
                     End If
                 Next
             Next
@@ -359,17 +359,17 @@ Public Class Form1
 
                 If Dest <> ".encrypt" Then
 
-                    lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted."
+                    Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
 
                 Else
                     strFileToEncrypt = F.FullName
 
                     strOutputEncrypt = strFileToEncrypt
 
-                    lblNameFileToEnCrypt.Text = strOutputEncrypt
+                    Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
                     strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
                     strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
-                    lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt
+                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
 
                     Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
@@ -378,13 +378,13 @@ Public Class Form1
 
                     If CancelAction Then
                         BWDecrypt.CancelAsync()
-                        lblNameFileDestinationToEnCrypt.Text = ""
-                        lblNameFileToEnCrypt.Text = ""
+                        Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
+                        Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                         Exit For
                     End If
 
                     NumberOfFiles = NumberOfFiles + 1
-                    lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource
+                    Invoke(Sub() lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource)
 
                 End If
             Next
@@ -399,16 +399,16 @@ Public Class Form1
 
                     If Dest <> ".encrypt" Then
 
-                        lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted."
+                        Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
 
                     Else
 
                         strFileToEncrypt = F.FullName
                         strOutputEncrypt = strFileToEncrypt
-                        lblNameFileToEnCrypt.Text = strOutputEncrypt
+                        Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
                         strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
                         strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
-                        lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt
+                        Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
                         Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                         Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
 
@@ -417,12 +417,12 @@ Public Class Form1
 
                         If CancelAction Then
                             BWDecrypt.CancelAsync()
-                            lblNameFileDestinationToEnCrypt.Text = ""
-                            lblNameFileToEnCrypt.Text = ""
+                            Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
+                            Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                             Exit For
                         End If
                         NumberOfFiles = NumberOfFiles + 1
-                        lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource
+                        Invoke(Sub() lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource)
                     End If
                 Next
             Next
@@ -516,8 +516,8 @@ Public Class Form1
         If My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
             Dim strPath As String
 
-            PanelEnDeCrypt.Enabled = False
-            lblMessagesInfo.Text = "Checking files. Please wait..."
+            Invoke(Sub() PanelEnDeCrypt.Enabled = False)
+            Invoke(Sub() lblMessagesInfo.Text = "Checking files. Please wait...")
 
             strPath = txtFolderPath.Text
 
@@ -531,11 +531,11 @@ Public Class Form1
 
             filessource = CStr(My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count)
 
-            lblNumberOfFiles.Text = "Files founded: " & filessource
-            lblMessagesInfo.Text = "Files checked complete."
+            Invoke(Sub() lblNumberOfFiles.Text = "Files founded: " & filessource)
+            Invoke(Sub() lblMessagesInfo.Text = "Files checked complete.")
 
 
-            PanelEnDeCrypt.Enabled = True
+            Invoke(Sub() PanelEnDeCrypt.Enabled = True)
 
         Else
             MsgBox("Must select folder.", MsgBoxStyle.OkOnly)

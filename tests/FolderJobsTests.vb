@@ -27,6 +27,11 @@ Public Class FolderJobsTests
         Next
 
         Using form As Form1 = Shown(New Form1())
+            ' Mono's Windows Forms does not carry a worker's change over to the form's thread: the form must.
+            Dim threads As New Concurrent.ConcurrentBag(Of Integer)
+            For Each label As Label In {form.lblMessagesInfo, form.lblNumberOfFiles, form.lblNameFileToEnCrypt, form.lblNameFileDestinationToEnCrypt}
+                AddHandler label.TextChanged, Sub() threads.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+            Next
             form.txtFolderPath.Text = folder
             Run(form, "secret", form.btnEncrypt)
             Assert.Equal({"/a_txt.encrypt", "/b_bin.encrypt", "/sub/c_txt.encrypt"}, FilesIn(folder))
@@ -37,6 +42,8 @@ Public Class FolderJobsTests
             For Each item In data
                 Assert.Equal(item.Value, FileIO.FileSystem.ReadAllBytes(folder & item.Key))
             Next
+            Assert.NotEmpty(threads)
+            Assert.All(threads, Sub(id) Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, id))
         End Using
         Directory.Delete(folder, True)
     End Sub
