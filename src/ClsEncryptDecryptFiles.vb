@@ -27,11 +27,15 @@ Public Class ClsEncryptDecryptFiles
             Key = d.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
             rm.Key = Key
             rm.Mode = CipherMode.ECB
-            Dim cTransform As ICryptoTransform = rm.CreateEncryptor()
-            Dim cipherText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
-            Return (cipherText)
+            Using cTransform As ICryptoTransform = rm.CreateEncryptor()
+                Dim cipherText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
+                Return (cipherText)
+            End Using
         Catch ex As Exception
 
+        Finally
+            rm.Dispose()
+            d.Dispose()
         End Try
 
     End Function
@@ -44,10 +48,15 @@ Public Class ClsEncryptDecryptFiles
             Key = d.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
             RM.Key = Key
             RM.Mode = CipherMode.ECB
-            Dim cTransform As ICryptoTransform = RM.CreateDecryptor()
-            Dim cipherText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
-            Return cipherText
+            Using cTransform As ICryptoTransform = RM.CreateDecryptor()
+                Dim cipherText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
+                Return cipherText
+            End Using
         Catch ex As Exception
+            Throw
+        Finally
+            RM.Dispose()
+            d.Dispose()
         End Try
     End Function
 

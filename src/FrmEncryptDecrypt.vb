@@ -32,35 +32,38 @@ Public Class FrmEncryptDecrypt
     End Sub
 
     Public Sub Encrypt()
-        ToolStripButtonEncrypt.Enabled = False
-        ToolStripDecrypt.Enabled = True
+        Invoke(Sub() ToolStripButtonEncrypt.Enabled = False)
+        Invoke(Sub() ToolStripDecrypt.Enabled = True)
         For i As Integer = 0 To LstFiles.Count - 1
             Try
                 Dim GetByte() As Byte = EncryptDecryptFiles.Encryption(LstFiles(i).FullName)
                 If GetByte.Length > 0 Then
                     My.Computer.FileSystem.WriteAllBytes(LstFiles(i).FullName, GetByte, False)
-                    CheckedListBoxListFiles.SetItemCheckState(i, CheckState.Checked)
-                    CheckedListBoxListFiles.SetSelected(i, True)
+                    Dim Item As Integer = i
+                    Invoke(Sub() CheckedListBoxListFiles.SetItemCheckState(Item, CheckState.Checked))
+                    Invoke(Sub() CheckedListBoxListFiles.SetSelected(Item, True))
                 End If
             Catch ex As Exception
+                Invoke(Sub() MsgBox(ex.Message))
             End Try
             Thread.Sleep(100)
         Next
     End Sub
 
     Public Sub Decrypt()
-        ToolStripButtonEncrypt.Enabled = True
-        ToolStripDecrypt.Enabled = False
+        Invoke(Sub() ToolStripButtonEncrypt.Enabled = True)
+        Invoke(Sub() ToolStripDecrypt.Enabled = False)
         For i As Integer = 0 To LstFiles.Count - 1
             Try
                 Dim GetByte() As Byte = EncryptDecryptFiles.Decryption(LstFiles(i).FullName)
                 If GetByte.Length > 0 Then
                     My.Computer.FileSystem.WriteAllBytes(LstFiles(i).FullName, GetByte, False)
-                    CheckedListBoxListFiles.SetItemCheckState(i, CheckState.Checked)
-                    CheckedListBoxListFiles.SetSelected(i, True)
+                    Dim Item As Integer = i
+                    Invoke(Sub() CheckedListBoxListFiles.SetItemCheckState(Item, CheckState.Checked))
+                    Invoke(Sub() CheckedListBoxListFiles.SetSelected(Item, True))
                 End If
             Catch ex As Exception
-
+                Invoke(Sub() MsgBox(ex.Message))
             End Try
             Thread.Sleep(100)
         Next
