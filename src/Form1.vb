@@ -13,6 +13,7 @@ Public Class Form1
     Private CancelAction As Boolean
     Private filessource As Integer = 0
     Private NumberOfFiles As Double
+    Private FilesFailed As Integer
     Private csCryptoStream As CryptoStream
 
     Private Enum CryptoAction
@@ -35,7 +36,7 @@ Public Class Form1
 
         ''Loop through characters and convert them to bytes
         For i = 0 To chrData.GetUpperBound(0)
-            bytDataToHash(i) = CByte(Asc(chrData(i)))
+            bytDataToHash(i) = CByte(Asc(chrData(i)) And 255)
         Next
 
         ''SHA512 returns 512 bit hash value. The first 256 bits are our key
@@ -60,7 +61,7 @@ Public Class Form1
 
         ''Loop through characters and convert them to bytes
         For i = 0 To chrData.GetUpperBound(0)
-            bytDataToHash(i) = CByte(Asc(chrData(i)))
+            bytDataToHash(i) = CByte(Asc(chrData(i)) And 255)
         Next
 
         ''SHA512 returns 512 bit hash value
@@ -82,7 +83,7 @@ Public Class Form1
     End Function
 
     ''we must create and IV from the password. An IV of 1234567890123456 would not create the same encrypted file as an IV of 2345678901234561
-    Private Sub EncryptOrDecryptFile(ByVal strInputFile As String, ByVal strOutputFile As String, ByVal bytKey As Byte(), ByVal bytIV As Byte(), ByVal Direction As CryptoAction)
+    Private Function EncryptOrDecryptFile(ByVal strInputFile As String, ByVal strOutputFile As String, ByVal bytKey As Byte(), ByVal bytIV As Byte(), ByVal Direction As CryptoAction) As Boolean
         Dim fiDeleteFile As System.IO.FileInfo
 
         Dim fiDeleteFileDecrypt As System.IO.FileInfo
@@ -155,6 +156,7 @@ Public Class Form1
                 Invoke(Sub() pbStatus.Value = 0)
 
             End If
+            Return True
 
         Catch ioEx As Exception When Err.Number = 53
             'This code runs if the file isn't found
@@ -162,8 +164,8 @@ Public Class Form1
 
         Catch ex As Exception
 
-            fsInput.Close()
-            fsOutput.Close()
+            If fsInput IsNot Nothing Then fsInput.Close()
+            If fsOutput IsNot Nothing Then fsOutput.Close()
 
             If Direction = CryptoAction.ActionDecrypt Then
                 'Delete the half-written decrypted output file
@@ -171,6 +173,7 @@ Public Class Form1
                 fiDeleteFileDecrypt.Delete()
                 Invoke(Sub() pbStatus.Value = 0)
                 Invoke(Sub() lblNameFileToEnCrypt.Text = "")
+                Invoke(Sub() lblMessagesInfo.Text = "This file cannot be decrypted.")
             Else
                 'Delete the half-written encrypted output file
                 fiDeleteFile = New FileInfo(lblNameFileDestinationToEnCrypt.Text)
@@ -182,8 +185,9 @@ Public Class Form1
             End If
 
         End Try
+        Return False
 
-    End Sub
+    End Function
 
     Private Sub btnEncrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEncrypt.Click
         'Make sure the folder and the password aren't empty
@@ -205,6 +209,7 @@ Public Class Form1
             ControlBox = False
             PanelEnDeCrypt.Enabled = False
             NumberOfFiles = 0.0
+            FilesFailed = 0
 
             BWEnCrypt.RunWorkerAsync()
 
@@ -234,14 +239,15 @@ Public Class Form1
 
                     strOutputEncrypt = strFileToEncrypt
                     Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
-                    strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace(".", "_"))
+                    'A name with an underscore keeps its dots, so that decrypting can give it back
+                    If Not F.Name.Contains("_") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace(".", "_"))
                     Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt")
 
                     Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
 
 
-                    EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
+                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
                     If CancelAction Then
                         BWEnCrypt.CancelAsync()
                         Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
@@ -249,12 +255,13 @@ Public Class Form1
                         Exit For
                     End If
 
-                    NumberOfFiles = NumberOfFiles + 1
+                    If Done Then NumberOfFiles = NumberOfFiles + 1 Else FilesFailed = FilesFailed + 1
                     Invoke(Sub() lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource)
                 End If
             Next
 
-            For Each SD As IO.DirectoryInfo In DirInfo.GetDirectories
+            For Each SD As IO.DirectoryInfo In DirInfo.GetDirectories("*", SearchOption.AllDirectories)
+                If CancelAction Then Exit For
                 For Each F As IO.FileInfo In SD.GetFiles 'return the files for encrypt and rename.
                     Dim Dest As String = ""
 
@@ -269,13 +276,13 @@ Public Class Form1
                         strFileToEncrypt = F.FullName
                         strOutputEncrypt = strFileToEncrypt
                         Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
-                        strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace(".", "_"))
+                        If Not F.Name.Contains("_") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace(".", "_"))
                         Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt")
 
                         Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                         Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
 
-                        EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
+                        Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
 
                         If CancelAction Then
                             BWEnCrypt.CancelAsync()
@@ -284,7 +291,7 @@ Public Class Form1
                             Exit For
                         End If
 
-                        NumberOfFiles = NumberOfFiles + 1
+                        If Done Then NumberOfFiles = NumberOfFiles + 1 Else FilesFailed = FilesFailed + 1
                         Invoke(Sub() lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource)
                     End If
                 Next
@@ -295,6 +302,8 @@ Public Class Form1
     Private Sub BWEnCrypt_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWEnCrypt.RunWorkerCompleted
         If CancelAction = True Then
             lblMessagesInfo.Text = "Decrypting cancel by user."
+        ElseIf FilesFailed > 0 Then
+            lblMessagesInfo.Text = FilesFailed & " file(s) cannot be encrypted."
         Else
 
             lblMessagesInfo.Text = "Encryption Complete."
@@ -336,6 +345,7 @@ Public Class Form1
             ControlBox = False
             PanelEnDeCrypt.Enabled = False
             NumberOfFiles = 0.0
+            FilesFailed = 0
 
 
             BWDecrypt.RunWorkerAsync()
@@ -367,14 +377,15 @@ Public Class Form1
                     strOutputEncrypt = strFileToEncrypt
 
                     Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
-                    strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
-                    strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
+                    strOutputEncrypt = strOutputEncrypt.Remove(strOutputEncrypt.Length - 8)
+                    'Underscores stand for dots only in a name without dots
+                    If Not Path.GetFileName(strOutputEncrypt).Contains(".") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
                     Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
 
                     Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
 
-                    EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
+                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
 
                     If CancelAction Then
                         BWDecrypt.CancelAsync()
@@ -383,13 +394,14 @@ Public Class Form1
                         Exit For
                     End If
 
-                    NumberOfFiles = NumberOfFiles + 1
+                    If Done Then NumberOfFiles = NumberOfFiles + 1 Else FilesFailed = FilesFailed + 1
                     Invoke(Sub() lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource)
 
                 End If
             Next
 
-            For Each SD As IO.DirectoryInfo In DirInfo.GetDirectories 'Check if exists directories on the folder main.
+            For Each SD As IO.DirectoryInfo In DirInfo.GetDirectories("*", SearchOption.AllDirectories) 'Check if exists directories on the folder main.
+                If CancelAction Then Exit For
 
                 For Each F As IO.FileInfo In SD.GetFiles 'return the files for decrypt and rename.
 
@@ -406,14 +418,14 @@ Public Class Form1
                         strFileToEncrypt = F.FullName
                         strOutputEncrypt = strFileToEncrypt
                         Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
-                        strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
-                        strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
+                        strOutputEncrypt = strOutputEncrypt.Remove(strOutputEncrypt.Length - 8)
+                        If Not Path.GetFileName(strOutputEncrypt).Contains(".") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
                         Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
                         Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                         Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
 
 
-                        EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
+                        Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
 
                         If CancelAction Then
                             BWDecrypt.CancelAsync()
@@ -421,7 +433,7 @@ Public Class Form1
                             Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                             Exit For
                         End If
-                        NumberOfFiles = NumberOfFiles + 1
+                        If Done Then NumberOfFiles = NumberOfFiles + 1 Else FilesFailed = FilesFailed + 1
                         Invoke(Sub() lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource)
                     End If
                 Next
@@ -432,6 +444,8 @@ Public Class Form1
     Private Sub BWDecrypt_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWDecrypt.RunWorkerCompleted
         If CancelAction = True Then
             lblMessagesInfo.Text = "Decrypting cancel by user."
+        ElseIf FilesFailed > 0 Then
+            lblMessagesInfo.Text = FilesFailed & " file(s) cannot be decrypted."
         Else
 
             lblMessagesInfo.Text = "Decryption Complete."
@@ -508,7 +522,7 @@ Public Class Form1
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         CancelAction = True
-        PanelEnDeCrypt.Enabled = True
+        PanelEnDeCrypt.Enabled = Not BWEnCrypt.IsBusy And Not BWDecrypt.IsBusy
         ControlBox = True
     End Sub
 
@@ -535,7 +549,7 @@ Public Class Form1
             Invoke(Sub() lblMessagesInfo.Text = "Files checked complete.")
 
 
-            Invoke(Sub() PanelEnDeCrypt.Enabled = True)
+            Invoke(Sub() PanelEnDeCrypt.Enabled = Not BWEnCrypt.IsBusy And Not BWDecrypt.IsBusy)
 
         Else
             MsgBox("Must select folder.", MsgBoxStyle.OkOnly)

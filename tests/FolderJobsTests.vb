@@ -17,11 +17,13 @@ Public Class FolderJobsTests
     <Fact>
     Sub Form1EncryptsAndDecryptsAFolderWithASubfolder()
         Dim folder As String = NewFolder()
-        Directory.CreateDirectory(Path.Combine(folder, "sub"))
+        Directory.CreateDirectory(Path.Combine(folder, "sub/deeper.encrypted"))
         Dim data As New Dictionary(Of String, Byte()) From {
             {"/a.txt", Text.Encoding.UTF8.GetBytes("plain text")},
             {"/b.bin", Enumerable.Range(0, 10000).Select(Function(i) CByte(i * 7 Mod 256)).ToArray()},
-            {"/sub/c.txt", Text.Encoding.UTF8.GetBytes("in the subfolder")}}
+            {"/my_file.txt", Text.Encoding.UTF8.GetBytes("underscore")},
+            {"/sub/c.txt", Text.Encoding.UTF8.GetBytes("in the subfolder")},
+            {"/sub/deeper.encrypted/d.txt", Text.Encoding.UTF8.GetBytes("two levels down")}}
         For Each item In data
             FileIO.FileSystem.WriteAllBytes(folder & item.Key, item.Value, False)
         Next
@@ -34,7 +36,7 @@ Public Class FolderJobsTests
             Next
             form.txtFolderPath.Text = folder
             Run(form, "secret", form.btnEncrypt)
-            Assert.Equal({"/a_txt.encrypt", "/b_bin.encrypt", "/sub/c_txt.encrypt"}, FilesIn(folder))
+            Assert.Equal({"/a_txt.encrypt", "/b_bin.encrypt", "/my_file.txt.encrypt", "/sub/c_txt.encrypt", "/sub/deeper.encrypted/d_txt.encrypt"}, FilesIn(folder))
             Assert.NotEqual(data("/b.bin").Length, New FileInfo(folder & "/b_bin.encrypt").Length)
 
             Run(form, "secret", form.btnDecrypt)
@@ -61,8 +63,12 @@ Public Class FolderJobsTests
 
             form.txtFolderPath.Text = folder
             Run(form, "right", form.btnEncrypt)
+            Dim messages As New List(Of String)
+            AddHandler form.lblMessagesInfo.TextChanged, Sub() messages.Add(form.lblMessagesInfo.Text)
             Run(form, "wrong", form.btnDecrypt)
             Assert.Equal({"/a_txt.encrypt"}, FilesIn(folder))
+            Assert.Contains("1 file(s) cannot be decrypted.", messages)
+            Assert.DoesNotContain("Decryption Complete.", messages)
             Run(form, "right", form.btnDecrypt)
             Assert.Equal("keep me", FileIO.FileSystem.ReadAllText(Path.Combine(folder, "a.txt")))
 
@@ -70,6 +76,48 @@ Public Class FolderJobsTests
             For Each field As Control In {form.txtFolderPath, form.txtPassEncryptDecrypt, form.txtPassEncryptDecrypt2, form.lblMessagesInfo, form.lblNumberOfFiles}
                 Assert.Equal("", field.Text)
             Next
+        End Using
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Sub Form1GoesOnPastAFileItCannotOpen()
+        Dim folder As String = NewFolder()
+        Directory.CreateDirectory(Path.Combine(folder, "sub"))
+        FileIO.FileSystem.WriteAllText(Path.Combine(folder, "a.txt"), "in use", False)
+        FileIO.FileSystem.WriteAllText(Path.Combine(folder, "sub/b.txt"), "free", False)
+
+        Using form As Form1 = Shown(New Form1()), inUse As New FileStream(Path.Combine(folder, "a.txt"), FileMode.Open, FileAccess.Read, FileShare.None)
+            form.txtFolderPath.Text = folder
+            Run(form, "key", form.btnEncrypt)
+            Assert.Equal({"/a.txt", "/sub/b_txt.encrypt"}, FilesIn(folder))
+            Assert.Equal("1 file(s) cannot be encrypted.", form.lblMessagesInfo.Text)
+        End Using
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Sub Form1CancelStopsEveryFolderAndTheNextRunStartsAfresh()
+        Dim folder As String = NewFolder()
+        For Each name As String In {"a.txt", "s1/x.txt", "s2/y.txt"}
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(folder, name)))
+            FileIO.FileSystem.WriteAllText(Path.Combine(folder, name), name, False)
+        Next
+
+        Using form As Form1 = Shown(New Form1())
+            Dim openWhileBusy As Boolean = False
+            AddHandler form.PanelEnDeCrypt.EnabledChanged, Sub() openWhileBusy = openWhileBusy Or (form.PanelEnDeCrypt.Enabled And form.BWEnCrypt.IsBusy)
+            ' Cancel as the first file starts: the run ends after it.
+            Dim cancel As EventHandler = Sub() If form.lblNameFileToEnCrypt.Text <> "" Then form.btnCancel.PerformClick()
+            AddHandler form.lblNameFileToEnCrypt.TextChanged, cancel
+            form.txtFolderPath.Text = folder
+            Run(form, "key", form.btnEncrypt)
+            Assert.Equal({"/a_txt.encrypt", "/s1/x.txt", "/s2/y.txt"}, FilesIn(folder))
+            Assert.False(openWhileBusy)
+
+            RemoveHandler form.lblNameFileToEnCrypt.TextChanged, cancel
+            Run(form, "key", form.btnEncrypt)
+            Assert.Equal({"/a_txt.encrypt", "/s1/x_txt.encrypt", "/s2/y_txt.encrypt"}, FilesIn(folder))
         End Using
         Directory.Delete(folder, True)
     End Sub
