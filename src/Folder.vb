@@ -15,6 +15,7 @@ Public Class Folder
     Dim CancelAction As Boolean
     Dim filessource As Integer = 0
     Dim NumberOfFiles As Double
+    Dim FilesFailed As Integer
     Private Enum CryptoAction
         ActionEncrypt = 1
         ActionDecrypt = 2
@@ -33,7 +34,7 @@ Public Class Folder
         Dim bytDataToHash(intLength) As Byte
 
         For i As Integer = 0 To chrData.GetUpperBound(0)
-            bytDataToHash(i) = CByte(Asc(chrData(i)))
+            bytDataToHash(i) = CByte(Asc(chrData(i)) And 255)
         Next
 
         Dim SHA512 As New SHA512Managed
@@ -54,7 +55,7 @@ Public Class Folder
         Dim bytDataToHash(intLength) As Byte
 
         For i As Integer = 0 To chrData.GetUpperBound(0)
-            bytDataToHash(i) = CByte(Asc(chrData(i)))
+            bytDataToHash(i) = CByte(Asc(chrData(i)) And 255)
         Next
 
         Dim SHA512 As New SHA512Managed
@@ -69,11 +70,11 @@ Public Class Folder
         Return bytIV
     End Function
 
-    Private Sub EncryptOrDecryptFile(ByVal strInputFile As String, _
+    Private Function EncryptOrDecryptFile(ByVal strInputFile As String, _
                                      ByVal strOutputFile As String, _
                                      ByVal bytKey() As Byte, _
                                      ByVal bytIV() As Byte, _
-                                     ByVal Direction As CryptoAction)
+                                     ByVal Direction As CryptoAction) As Boolean
         Try
             fsInput = New System.IO.FileStream(strInputFile, IO.FileMode.Open, IO.FileAccess.Read)
             fsOutput = New System.IO.FileStream(strOutputFile, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
@@ -84,8 +85,8 @@ Public Class Folder
             Dim intBytesInCurrentBlock As Integer 'current bytes being processed
 
             Dim RMCrypto As New RijndaelManaged()
-            pbStatus.Value = 0
-            pbStatus.Maximum = 100
+            Invoke(Sub() pbStatus.Value = 0)
+            Invoke(Sub() pbStatus.Maximum = 100)
             Select Case Direction
                 Case CryptoAction.ActionEncrypt
                     csCryptoStream = _
@@ -103,7 +104,7 @@ Public Class Folder
                 intBytesInCurrentBlock = fsInput.Read(bytBuffer, 0, 4096)
                 csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
                 lngBytesProcessed = lngBytesProcessed + CLng(intBytesInCurrentBlock)
-                pbStatus.Value = CInt((CDbl(lngBytesProcessed) / CDbl(lngFileLength)) * 100)
+                Invoke(Sub() pbStatus.Value = CInt((CDbl(lngBytesProcessed) / CDbl(lngFileLength)) * 100))
             End While
 
             csCryptoStream.Close()
@@ -122,35 +123,38 @@ Public Class Folder
             Dim strTemp As String = vbCrLf
             If Direction = CryptoAction.ActionEncrypt Then
 
-                lblMessagesInfo.Text = "Encryption Complete. Total bytes processed = " & lngBytesProcessed.ToString
-                pbStatus.Value = 0
+                Invoke(Sub() lblMessagesInfo.Text = "Encryption Complete. Total bytes processed = " & lngBytesProcessed.ToString)
+                Invoke(Sub() pbStatus.Value = 0)
 
             Else
-                lblMessagesInfo.Text = "Decryption Complete. Total bytes processed = " & lngBytesProcessed.ToString
-                pbStatus.Value = 0
+                Invoke(Sub() lblMessagesInfo.Text = "Decryption Complete. Total bytes processed = " & lngBytesProcessed.ToString)
+                Invoke(Sub() pbStatus.Value = 0)
             End If
+            Return True
         Catch exArgument As System.Exception When Err.Number = 53
-            lblMessagesInfo.Text = "Please check to make sure the path and filename are correct and if the file exists."
+            Invoke(Sub() lblMessagesInfo.Text = "Please check to make sure the path and filename are correct and if the file exists.")
         Catch exFile As System.Exception
 
-            fsInput.Close()
-            fsOutput.Close()
+            If fsInput IsNot Nothing Then fsInput.Close()
+            If fsOutput IsNot Nothing Then fsOutput.Close()
 
             If Direction = CryptoAction.ActionDecrypt Then
                 Dim fileToDelete2 As New IO.FileInfo(lblNameFileDestinationToEnCrypt.Text)
                 fileToDelete2.Delete()
-                pbStatus.Value = 0
-                lblNameFileToEnCrypt.Text = ""
+                Invoke(Sub() pbStatus.Value = 0)
+                Invoke(Sub() lblNameFileToEnCrypt.Text = "")
+                Invoke(Sub() lblMessagesInfo.Text = "This file cannot be decrypted.")
             Else
                 Dim fileToDelete As New IO.FileInfo(lblNameFileDestinationToEnCrypt.Text)
                 fileToDelete.Delete()
-                pbStatus.Value = 0
-                lblNameFileToEnCrypt.Text = ""
-                lblMessagesInfo.Text = "This file cannot be encrypted."
+                Invoke(Sub() pbStatus.Value = 0)
+                Invoke(Sub() lblNameFileToEnCrypt.Text = "")
+                Invoke(Sub() lblMessagesInfo.Text = "This file cannot be encrypted.")
             End If
 
         End Try
-    End Sub
+        Return False
+    End Function
 
     Private Sub btnEncrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEncrypt.Click
         If txtFolderPath.Text = "" Then
@@ -164,6 +168,7 @@ Public Class Folder
             Me.ControlBox = False
             Me.PanelEnDeCrypt.Enabled = False
             NumberOfFiles = 0
+            FilesFailed = 0
             BWEnCrypt.RunWorkerAsync()
         End If
     End Sub
@@ -175,51 +180,53 @@ Public Class Folder
             For Each F As IO.FileInfo In DI.GetFiles
                 Dim strright As String = RightChar(F.FullName, 8)
                 If strright = ".encrypt" Then
-                    lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted."
+                    Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted.")
                     Continue For
                 End If
                 strFileToEncrypt = F.FullName
                 strOutputEncrypt = strFileToEncrypt
-                lblNameFileToEnCrypt.Text = strOutputEncrypt
-                strOutputEncrypt = strOutputEncrypt.Replace("."c, "_"c)
-                lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt"
+                Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
+                'A name with an underscore keeps its dots, so that decrypting can give it back
+                If Not F.Name.Contains("_") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("."c, "_"c))
+                Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt")
                 Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                 Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionEncrypt)
+                Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionEncrypt)
                 If CancelAction = True Then
                     BWEnCrypt.CancelAsync()
-                    lblNameFileDestinationToEnCrypt.Text = ""
-                    lblNameFileToEnCrypt.Text = ""
+                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
+                    Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                     Exit For
                 End If
-                NumberOfFiles += 1
-                lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource
+                If Done Then NumberOfFiles += 1 Else FilesFailed += 1
+                Invoke(Sub() lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource)
             Next
 
 
-            For Each S As IO.DirectoryInfo In DI.GetDirectories
+            For Each S As IO.DirectoryInfo In DI.GetDirectories("*", SearchOption.AllDirectories)
+                If CancelAction = True Then Exit For
                 For Each F As IO.FileInfo In S.GetFiles
                     Dim strright As String = RightChar(F.FullName, 8)
                     If strright = ".encrypt" Then
-                        lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted."
+                        Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted.")
                         Continue For
                     End If
                     strFileToEncrypt = F.FullName
                     strOutputEncrypt = strFileToEncrypt
-                    lblNameFileToEnCrypt.Text = strOutputEncrypt
-                    strOutputEncrypt = strOutputEncrypt.Replace("."c, "_"c)
-                    lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt"
+                    Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
+                    If Not F.Name.Contains("_") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("."c, "_"c))
+                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt")
                     Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                    EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionEncrypt)
+                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionEncrypt)
                     If CancelAction = True Then
                         BWEnCrypt.CancelAsync()
-                        lblNameFileDestinationToEnCrypt.Text = ""
-                        lblNameFileToEnCrypt.Text = ""
+                        Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
+                        Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                         Exit For
                     End If
-                    NumberOfFiles += 1
-                    lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource
+                    If Done Then NumberOfFiles += 1 Else FilesFailed += 1
+                    Invoke(Sub() lblNumberOfFiles.Text = "Files encrypted: " & NumberOfFiles & "/" & filessource)
                 Next
             Next
         End If
@@ -228,6 +235,8 @@ Public Class Folder
     Private Sub BWEnCrypt_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWEnCrypt.RunWorkerCompleted
         If CancelAction = True Then
             lblMessagesInfo.Text = "Decrypting cancel by user."
+        ElseIf FilesFailed > 0 Then
+            lblMessagesInfo.Text = FilesFailed & " file(s) cannot be encrypted."
         Else
             lblMessagesInfo.Text = "Encryption Complete."
         End If
@@ -260,6 +269,7 @@ Public Class Folder
             me.ControlBox = False
             me.PanelEnDeCrypt.Enabled = False
             NumberOfFiles = 0
+            FilesFailed = 0
             BWDecrypt.RunWorkerAsync()
         End If
     End Sub
@@ -271,51 +281,53 @@ Public Class Folder
             For Each F As IO.FileInfo In DI.GetFiles
                 Dim strright As String = RightChar(F.FullName, 8)
                 If strright <> ".encrypt" Then
-                    lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted."
+                    Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
                     Continue For
                 End If
                 strFileToEncrypt = F.FullName
                 strOutputEncrypt = strFileToEncrypt
-                lblNameFileToEnCrypt.Text = strOutputEncrypt
-                strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
-                strOutputEncrypt = strOutputEncrypt.Replace("_"c, "."c)
-                lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt
+                Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
+                strOutputEncrypt = strOutputEncrypt.Remove(strOutputEncrypt.Length - 8)
+                'Underscores stand for dots only in a name without dots
+                If Not Path.GetFileName(strOutputEncrypt).Contains(".") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_"c, "."c))
+                Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
                 Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                 Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionDecrypt)
+                Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionDecrypt)
                 If CancelAction = True Then
                     BWDecrypt.CancelAsync()
-                    lblNameFileDestinationToEnCrypt.Text = ""
-                    lblNameFileToEnCrypt.Text = ""
+                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
+                    Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                     Exit For
                 End If
-                NumberOfFiles += 1
-                lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource
+                If Done Then NumberOfFiles += 1 Else FilesFailed += 1
+                Invoke(Sub() lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource)
             Next
-            For Each S As IO.DirectoryInfo In DI.GetDirectories
+            For Each S As IO.DirectoryInfo In DI.GetDirectories("*", SearchOption.AllDirectories)
+                If CancelAction = True Then Exit For
                 For Each F As IO.FileInfo In S.GetFiles
                     Dim strright As String = RightChar(F.FullName, 8)
                     If strright <> ".encrypt" Then
-                        lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted."
+                        Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
                         Continue For
                     End If
                     strFileToEncrypt = F.FullName
                     strOutputEncrypt = strFileToEncrypt
-                    lblNameFileToEnCrypt.Text = strOutputEncrypt
-                    strOutputEncrypt = strOutputEncrypt.Replace(".encrypt", "")
-                    strOutputEncrypt = strOutputEncrypt.Replace("_"c, "."c)
-                    lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt
+                    Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
+                    strOutputEncrypt = strOutputEncrypt.Remove(strOutputEncrypt.Length - 8)
+                    If Not Path.GetFileName(strOutputEncrypt).Contains(".") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_"c, "."c))
+                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
                     Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                    EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionDecrypt)
+                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionDecrypt)
                     If CancelAction = True Then
                         BWDecrypt.CancelAsync()
-                        lblNameFileDestinationToEnCrypt.Text = ""
-                        lblNameFileToEnCrypt.Text = ""
+                        Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
+                        Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                         Exit For
                     End If
-                    NumberOfFiles += 1
-                    lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource
+                    If Done Then NumberOfFiles += 1 Else FilesFailed += 1
+                    Invoke(Sub() lblNumberOfFiles.Text = "Files decrypted: " & NumberOfFiles & "/" & filessource)
                 Next
             Next
         End If
@@ -324,6 +336,8 @@ Public Class Folder
     Private Sub BWDecrypt_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWDecrypt.RunWorkerCompleted
         If CancelAction = True Then
             lblMessagesInfo.Text = "Decrypting cancel by user."
+        ElseIf FilesFailed > 0 Then
+            lblMessagesInfo.Text = FilesFailed & " file(s) cannot be decrypted."
         Else
             lblMessagesInfo.Text = "Decryption Complete."
         End If
@@ -386,7 +400,7 @@ Public Class Folder
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         CancelAction = True
-        Me.PanelEnDeCrypt.Enabled = True
+        Me.PanelEnDeCrypt.Enabled = Not BWEnCrypt.IsBusy And Not BWDecrypt.IsBusy
         Me.ControlBox = True
     End Sub
 
@@ -408,7 +422,7 @@ Public Class Folder
             filessource = CStr(My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count)
             Invoke(Sub() lblNumberOfFiles.Text = "Files founded: " & filessource)
             Invoke(Sub() lblMessagesInfo.Text = "Files checked complete.")
-            Invoke(Sub() Me.PanelEnDeCrypt.Enabled = True)
+            Invoke(Sub() Me.PanelEnDeCrypt.Enabled = Not BWEnCrypt.IsBusy And Not BWDecrypt.IsBusy)
         Else
             MsgBox("Must select folder.")
         End If
