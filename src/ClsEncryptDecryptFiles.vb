@@ -22,7 +22,6 @@ Public Class ClsEncryptDecryptFiles
         Dim rm As New RijndaelManaged()
         Dim d As New SHA256Cng()
         Dim Key() As Byte
-        Dim ENPassWord = ""
         Try
             Key = d.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
             rm.Key = Key

@@ -30,8 +30,7 @@ Public Class Folder
 
     Private Function CreateKey(ByVal strPassword As String) As Byte()
         Dim chrData() As Char = strPassword.ToCharArray
-        Dim intLength As Integer = chrData.GetUpperBound(0)
-        Dim bytDataToHash(intLength) As Byte
+        Dim bytDataToHash(chrData.GetUpperBound(0)) As Byte
 
         For i As Integer = 0 To chrData.GetUpperBound(0)
             bytDataToHash(i) = CByte(Asc(chrData(i)) And 255)
@@ -51,8 +50,7 @@ Public Class Folder
 
     Private Function CreateIV(ByVal strPassword As String) As Byte()
         Dim chrData() As Char = strPassword.ToCharArray
-        Dim intLength As Integer = chrData.GetUpperBound(0)
-        Dim bytDataToHash(intLength) As Byte
+        Dim bytDataToHash(chrData.GetUpperBound(0)) As Byte
 
         For i As Integer = 0 To chrData.GetUpperBound(0)
             bytDataToHash(i) = CByte(Asc(chrData(i)) And 255)
@@ -120,7 +118,6 @@ Public Class Folder
                 fileToDelete.Delete()
             End If
 
-            Dim strTemp As String = vbCrLf
             If Direction = CryptoAction.ActionEncrypt Then
 
                 Invoke(Sub() lblMessagesInfo.Text = "Encryption Complete. Total bytes processed = " & lngBytesProcessed.ToString)

@@ -147,7 +147,6 @@ Public Class Form1
                 fiDeleteFileDecrypt = New FileInfo(strInputFile)
                 fiDeleteFileDecrypt.Delete()
             End If
-            Dim punctuation As String = vbCrLf
             If Direction = CryptoAction.ActionEncrypt Then
                 Invoke(Sub() lblMessagesInfo.Text = "Encryption Complete. Total bytes processed = " & lngBytesProcessed.ToString)
                 Invoke(Sub() pbStatus.Value = 0)
