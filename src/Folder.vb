@@ -101,8 +101,8 @@ Public Class Folder
             While lngBytesProcessed < lngFileLength
                 intBytesInCurrentBlock = fsInput.Read(bytBuffer, 0, 4096)
                 csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
-                lngBytesProcessed = lngBytesProcessed + CLng(intBytesInCurrentBlock)
-                Invoke(Sub() pbStatus.Value = CInt((CDbl(lngBytesProcessed) / CDbl(lngFileLength)) * 100))
+                lngBytesProcessed = lngBytesProcessed + intBytesInCurrentBlock
+                Invoke(Sub() pbStatus.Value = CInt(lngBytesProcessed / lngFileLength * 100))
             End While
 
             csCryptoStream.Close()
@@ -159,7 +159,7 @@ Public Class Folder
         ElseIf txtPassEncryptDecrypt.Text = "" Then
             MsgBox("Please enter encrypt password")
         ElseIf My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
-            Me.ThreadCheckFilesOnFolder = New Threading.Thread(New Threading.ThreadStart(AddressOf BeginCheckFiles))
+            Me.ThreadCheckFilesOnFolder = New Threading.Thread(AddressOf BeginCheckFiles)
             Me.ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
             Me.ThreadCheckFilesOnFolder.Start()
             Me.ControlBox = False
@@ -188,7 +188,7 @@ Public Class Folder
                 Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt")
                 Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                 Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionEncrypt)
+                Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
                 If CancelAction = True Then
                     BWEnCrypt.CancelAsync()
                     Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
@@ -215,7 +215,7 @@ Public Class Folder
                     Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt & ".encrypt")
                     Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionEncrypt)
+                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionEncrypt)
                     If CancelAction = True Then
                         BWEnCrypt.CancelAsync()
                         Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
@@ -260,7 +260,7 @@ Public Class Folder
             Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
 
 
-            Me.ThreadCheckFilesOnFolder = New Threading.Thread(New Threading.ThreadStart(AddressOf BeginCheckFiles))
+            Me.ThreadCheckFilesOnFolder = New Threading.Thread(AddressOf BeginCheckFiles)
             Me.ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
             Me.ThreadCheckFilesOnFolder.Start()
             me.ControlBox = False
@@ -290,7 +290,7 @@ Public Class Folder
                 Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
                 Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                 Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionDecrypt)
+                Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
                 If CancelAction = True Then
                     BWDecrypt.CancelAsync()
                     Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
@@ -316,7 +316,7 @@ Public Class Folder
                     Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
                     Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, Folder.CryptoAction.ActionDecrypt)
+                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
                     If CancelAction = True Then
                         BWDecrypt.CancelAsync()
                         Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
@@ -389,7 +389,7 @@ Public Class Folder
         CancelAction = False
         FBD.ShowDialog()
         txtFolderPath.Text = FBD.SelectedPath
-        Me.ThreadCheckFilesOnFolder = New Threading.Thread(New Threading.ThreadStart(AddressOf BeginCheckFiles))
+        Me.ThreadCheckFilesOnFolder = New Threading.Thread(AddressOf BeginCheckFiles)
         Me.ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
         Me.ThreadCheckFilesOnFolder.Start()
 
@@ -416,7 +416,7 @@ Public Class Folder
             dirInfo.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
             IO.File.SetAccessControl(path, dirInfo)
 
-            filessource = CStr(My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count)
+            filessource = My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count
             Invoke(Sub() lblNumberOfFiles.Text = "Files founded: " & filessource)
             Invoke(Sub() lblMessagesInfo.Text = "Files checked complete.")
             Invoke(Sub() Me.PanelEnDeCrypt.Enabled = Not BWEnCrypt.IsBusy And Not BWDecrypt.IsBusy)

@@ -127,7 +127,7 @@ Public Class Form1
                 'Pass bytes to cryptostream (encrypts then writes to output FileStream)
                 csCryptoStream.Write(bytBuffer, 0, intBytesInCurrentBlock)
 
-                lngBytesProcessed = lngBytesProcessed + CLng(intBytesInCurrentBlock)
+                lngBytesProcessed = lngBytesProcessed + intBytesInCurrentBlock
                 Invoke(Sub() pbStatus.Value = CInt(lngBytesProcessed / lngFileLength * 100))
 
             End While
@@ -542,7 +542,7 @@ Public Class Form1
             ac.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
             IO.File.SetAccessControl(strPath, ac)
 
-            filessource = CStr(My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count)
+            filessource = My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count
 
             Invoke(Sub() lblNumberOfFiles.Text = "Files founded: " & filessource)
             Invoke(Sub() lblMessagesInfo.Text = "Files checked complete.")
