@@ -256,8 +256,8 @@ Public Class Folder
 
             IO.File.SetAccessControl(path, dirInfo)
 
-            Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
-            Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+            Shell("attrib.exe -s -h -a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
+            Shell("attrib.exe -s -h -a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
 
 
             Me.ThreadCheckFilesOnFolder = New Threading.Thread(AddressOf BeginCheckFiles)
@@ -351,8 +351,8 @@ Public Class Folder
             Dim path As String = txtFolderPath.Text
             If My.Computer.FileSystem.DirectoryExists(path) Then
 
-                Shell("attrib.exe +s +h +a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
-                Shell("attrib.exe +s +h +a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+                Shell("attrib.exe +s +h +a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
+                Shell("attrib.exe +s +h +a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
 
                 Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(txtFolderPath.Text)
 
@@ -376,8 +376,8 @@ Public Class Folder
 
                 IO.File.SetAccessControl(path, dirInfo)
 
-                Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
-                Shell("attrib.exe -s -h -a " & Chr(34) & txtFolderPath.Text & Chr(34), AppWinStyle.Hide)
+                Shell("attrib.exe -s -h -a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
+                Shell("attrib.exe -s -h -a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
 
                 lblMessagesInfo.Text = "Folder unlocked."
             End If
