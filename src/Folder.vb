@@ -22,7 +22,7 @@ Public Class Folder
     End Enum
     Dim csCryptoStream As CryptoStream
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Folder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Control.CheckForIllegalCrossThreadCalls = False
         Me.Text = "Folder Lock And Unlock" & My.Application.Info.Version.ToString
         Show()
@@ -128,16 +128,16 @@ Public Class Folder
                 Invoke(Sub() pbStatus.Value = 0)
             End If
             Return True
-        Catch exArgument As System.Exception When Err.Number = 53
+        Catch ioEx As System.Exception When Err.Number = 53
             Invoke(Sub() lblMessagesInfo.Text = "Please check to make sure the path and filename are correct and if the file exists.")
-        Catch exFile As System.Exception
+        Catch ex As System.Exception
 
             If fsInput IsNot Nothing Then fsInput.Close()
             If fsOutput IsNot Nothing Then fsOutput.Close()
 
             If Direction = CryptoAction.ActionDecrypt Then
-                Dim fileToDelete2 As New IO.FileInfo(lblNameFileDestinationToEnCrypt.Text)
-                fileToDelete2.Delete()
+                Dim fileToDelete As New IO.FileInfo(lblNameFileDestinationToEnCrypt.Text)
+                fileToDelete.Delete()
                 Invoke(Sub() pbStatus.Value = 0)
                 Invoke(Sub() lblNameFileToEnCrypt.Text = "")
                 Invoke(Sub() lblMessagesInfo.Text = "This file cannot be decrypted.")
@@ -251,10 +251,10 @@ Public Class Folder
         ElseIf My.Computer.FileSystem.DirectoryExists(txtFolderPath.Text) Then
 
             Dim path As String = txtFolderPath.Text
-            Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(path)
-            dirInfo.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+            Dim ac As FileSystemSecurity = IO.File.GetAccessControl(path)
+            ac.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
 
-            IO.File.SetAccessControl(path, dirInfo)
+            IO.File.SetAccessControl(path, ac)
 
             Shell("attrib.exe -s -h -a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
             Shell("attrib.exe -s -h -a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
@@ -263,8 +263,8 @@ Public Class Folder
             Me.ThreadCheckFilesOnFolder = New Threading.Thread(AddressOf BeginCheckFiles)
             Me.ThreadCheckFilesOnFolder.Priority = Threading.ThreadPriority.Lowest
             Me.ThreadCheckFilesOnFolder.Start()
-            me.ControlBox = False
-            me.PanelEnDeCrypt.Enabled = False
+            Me.ControlBox = False
+            Me.PanelEnDeCrypt.Enabled = False
             NumberOfFiles = 0
             FilesFailed = 0
             BWDecrypt.RunWorkerAsync()
@@ -354,11 +354,11 @@ Public Class Folder
                 Shell("attrib.exe +s +h +a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
                 Shell("attrib.exe +s +h +a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
 
-                Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(txtFolderPath.Text)
+                Dim ac As FileSystemSecurity = IO.File.GetAccessControl(txtFolderPath.Text)
 
-                dirInfo.AddAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+                ac.AddAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
 
-                IO.File.SetAccessControl(txtFolderPath.Text, dirInfo)
+                IO.File.SetAccessControl(txtFolderPath.Text, ac)
                 lblMessagesInfo.Text = "Folder locked."
             End If
         End If
@@ -371,10 +371,10 @@ Public Class Folder
             Dim path As String = txtFolderPath.Text
             If My.Computer.FileSystem.DirectoryExists(path) Then
 
-                Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(path)
-                dirInfo.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+                Dim ac As FileSystemSecurity = IO.File.GetAccessControl(path)
+                ac.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
 
-                IO.File.SetAccessControl(path, dirInfo)
+                IO.File.SetAccessControl(path, ac)
 
                 Shell("attrib.exe -s -h -a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
                 Shell("attrib.exe -s -h -a " & ControlChars.Quote & txtFolderPath.Text & ControlChars.Quote, AppWinStyle.Hide)
@@ -412,9 +412,9 @@ Public Class Folder
                 Exit Sub
             End If
 
-            Dim dirInfo As FileSystemSecurity = IO.File.GetAccessControl(path)
-            dirInfo.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
-            IO.File.SetAccessControl(path, dirInfo)
+            Dim ac As FileSystemSecurity = IO.File.GetAccessControl(path)
+            ac.RemoveAccessRule(New System.Security.AccessControl.FileSystemAccessRule(Environment.UserName, System.Security.AccessControl.FileSystemRights.FullControl, System.Security.AccessControl.AccessControlType.Deny))
+            IO.File.SetAccessControl(path, ac)
 
             filessource = My.Computer.FileSystem.GetFiles(txtFolderPath.Text, FileIO.SearchOption.SearchAllSubDirectories).Count
             Invoke(Sub() lblNumberOfFiles.Text = "Files founded: " & filessource)
