@@ -175,8 +175,8 @@ Public Class Folder
         Dim DI As New IO.DirectoryInfo(txtFolderPath.Text)
         If DI.Exists Then
             For Each F As IO.FileInfo In DI.GetFiles
-                Dim strright As String = RightChar(F.FullName, 8)
-                If strright = ".encrypt" Then
+                Dim strRight As String = RightChar(F.FullName, 8)
+                If strRight = ".encrypt" Then
                     Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted.")
                     Continue For
                 End If
@@ -203,8 +203,8 @@ Public Class Folder
             For Each S As IO.DirectoryInfo In DI.GetDirectories("*", SearchOption.AllDirectories)
                 If CancelAction = True Then Exit For
                 For Each F As IO.FileInfo In S.GetFiles
-                    Dim strright As String = RightChar(F.FullName, 8)
-                    If strright = ".encrypt" Then
+                    Dim strRight As String = RightChar(F.FullName, 8)
+                    If strRight = ".encrypt" Then
                         Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted.")
                         Continue For
                     End If
@@ -276,8 +276,8 @@ Public Class Folder
         Dim DI As New IO.DirectoryInfo(txtFolderPath.Text)
         If DI.Exists Then
             For Each F As IO.FileInfo In DI.GetFiles
-                Dim strright As String = RightChar(F.FullName, 8)
-                If strright <> ".encrypt" Then
+                Dim strRight As String = RightChar(F.FullName, 8)
+                If strRight <> ".encrypt" Then
                     Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
                     Continue For
                 End If
@@ -303,8 +303,8 @@ Public Class Folder
             For Each S As IO.DirectoryInfo In DI.GetDirectories("*", SearchOption.AllDirectories)
                 If CancelAction = True Then Exit For
                 For Each F As IO.FileInfo In S.GetFiles
-                    Dim strright As String = RightChar(F.FullName, 8)
-                    If strright <> ".encrypt" Then
+                    Dim strRight As String = RightChar(F.FullName, 8)
+                    If strRight <> ".encrypt" Then
                         Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
                         Continue For
                     End If

@@ -225,11 +225,9 @@ Public Class Form1
         If DirInfo.Exists Then
 
             For Each F As IO.FileInfo In DirInfo.GetFiles 'return the files for encrypt and rename.
-                Dim Dest As String = ""
+                Dim strRight As String = RightChar(F.FullName, 8)
 
-                Dest = RightChar(F.FullName, 8)
-
-                If Dest = ".encrypt" Then
+                If strRight = ".encrypt" Then
 
                     Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted.")
 
@@ -262,11 +260,9 @@ Public Class Form1
             For Each SD As IO.DirectoryInfo In DirInfo.GetDirectories("*", SearchOption.AllDirectories)
                 If CancelAction Then Exit For
                 For Each F As IO.FileInfo In SD.GetFiles 'return the files for encrypt and rename.
-                    Dim Dest As String = ""
+                    Dim strRight As String = RightChar(F.FullName, 8)
 
-                    Dest = RightChar(F.FullName, 8)
-
-                    If Dest = ".encrypt" Then
+                    If strRight = ".encrypt" Then
 
                         Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not decrypted.")
 
@@ -362,11 +358,9 @@ Public Class Form1
         If DirInfo.Exists Then
 
             For Each F As IO.FileInfo In DirInfo.GetFiles 'return the files for decrypt and rename.
-                Dim Dest As String = ""
+                Dim strRight As String = RightChar(F.FullName, 8)
 
-                Dest = RightChar(F.FullName, 8)
-
-                If Dest <> ".encrypt" Then
+                If strRight <> ".encrypt" Then
 
                     Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
 
@@ -404,11 +398,9 @@ Public Class Form1
 
                 For Each F As IO.FileInfo In SD.GetFiles 'return the files for decrypt and rename.
 
-                    Dim Dest As String = ""
+                    Dim strRight As String = RightChar(F.FullName, 8)
 
-                    Dest = RightChar(F.FullName, 8)
-
-                    If Dest <> ".encrypt" Then
+                    If strRight <> ".encrypt" Then
 
                         Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
 
