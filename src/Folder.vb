@@ -281,16 +281,16 @@ Public Class Folder
                     Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
                     Continue For
                 End If
-                strFileToEncrypt = F.FullName
-                strOutputEncrypt = strFileToEncrypt
-                Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
-                strOutputEncrypt = strOutputEncrypt.Remove(strOutputEncrypt.Length - 8)
+                strFileToDecrypt = F.FullName
+                strOutputDecrypt = strFileToDecrypt
+                Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputDecrypt)
+                strOutputDecrypt = strOutputDecrypt.Remove(strOutputDecrypt.Length - 8)
                 'Underscores stand for dots only in a name without dots
-                If Not Path.GetFileName(strOutputEncrypt).Contains(".") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_"c, "."c))
-                Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
+                If Not Path.GetFileName(strOutputDecrypt).Contains(".") Then strOutputDecrypt = Path.Combine(Path.GetDirectoryName(strOutputDecrypt), Path.GetFileName(strOutputDecrypt).Replace("_"c, "."c))
+                Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputDecrypt)
                 Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                 Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
+                Dim Done As Boolean = EncryptOrDecryptFile(strFileToDecrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
                 If CancelAction = True Then
                     BWDecrypt.CancelAsync()
                     Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")
@@ -308,15 +308,15 @@ Public Class Folder
                         Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
                         Continue For
                     End If
-                    strFileToEncrypt = F.FullName
-                    strOutputEncrypt = strFileToEncrypt
-                    Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
-                    strOutputEncrypt = strOutputEncrypt.Remove(strOutputEncrypt.Length - 8)
-                    If Not Path.GetFileName(strOutputEncrypt).Contains(".") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_"c, "."c))
-                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
+                    strFileToDecrypt = F.FullName
+                    strOutputDecrypt = strFileToDecrypt
+                    Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputDecrypt)
+                    strOutputDecrypt = strOutputDecrypt.Remove(strOutputDecrypt.Length - 8)
+                    If Not Path.GetFileName(strOutputDecrypt).Contains(".") Then strOutputDecrypt = Path.Combine(Path.GetDirectoryName(strOutputDecrypt), Path.GetFileName(strOutputDecrypt).Replace("_"c, "."c))
+                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputDecrypt)
                     Dim bytKey() As Byte = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV() As Byte = CreateIV(txtPassEncryptDecrypt.Text)
-                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
+                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToDecrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
                     If CancelAction = True Then
                         BWDecrypt.CancelAsync()
                         Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = "")

@@ -365,20 +365,20 @@ Public Class Form1
                     Invoke(Sub() lblMessagesInfo.Text = "This file '" & F.FullName & "' not encrypted.")
 
                 Else
-                    strFileToEncrypt = F.FullName
+                    strFileToDecrypt = F.FullName
 
-                    strOutputEncrypt = strFileToEncrypt
+                    strOutputDecrypt = strFileToDecrypt
 
-                    Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
-                    strOutputEncrypt = strOutputEncrypt.Remove(strOutputEncrypt.Length - 8)
+                    Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputDecrypt)
+                    strOutputDecrypt = strOutputDecrypt.Remove(strOutputDecrypt.Length - 8)
                     'Underscores stand for dots only in a name without dots
-                    If Not Path.GetFileName(strOutputEncrypt).Contains(".") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
-                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
+                    If Not Path.GetFileName(strOutputDecrypt).Contains(".") Then strOutputDecrypt = Path.Combine(Path.GetDirectoryName(strOutputDecrypt), Path.GetFileName(strOutputDecrypt).Replace("_", "."))
+                    Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputDecrypt)
 
                     Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                     Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
 
-                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
+                    Dim Done As Boolean = EncryptOrDecryptFile(strFileToDecrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
 
                     If CancelAction Then
                         BWDecrypt.CancelAsync()
@@ -406,17 +406,17 @@ Public Class Form1
 
                     Else
 
-                        strFileToEncrypt = F.FullName
-                        strOutputEncrypt = strFileToEncrypt
-                        Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputEncrypt)
-                        strOutputEncrypt = strOutputEncrypt.Remove(strOutputEncrypt.Length - 8)
-                        If Not Path.GetFileName(strOutputEncrypt).Contains(".") Then strOutputEncrypt = Path.Combine(Path.GetDirectoryName(strOutputEncrypt), Path.GetFileName(strOutputEncrypt).Replace("_", "."))
-                        Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputEncrypt)
+                        strFileToDecrypt = F.FullName
+                        strOutputDecrypt = strFileToDecrypt
+                        Invoke(Sub() lblNameFileToEnCrypt.Text = strOutputDecrypt)
+                        strOutputDecrypt = strOutputDecrypt.Remove(strOutputDecrypt.Length - 8)
+                        If Not Path.GetFileName(strOutputDecrypt).Contains(".") Then strOutputDecrypt = Path.Combine(Path.GetDirectoryName(strOutputDecrypt), Path.GetFileName(strOutputDecrypt).Replace("_", "."))
+                        Invoke(Sub() lblNameFileDestinationToEnCrypt.Text = strOutputDecrypt)
                         Dim bytKey As Byte() = CreateKey(txtPassEncryptDecrypt.Text)
                         Dim bytIV As Byte() = CreateIV(txtPassEncryptDecrypt.Text)
 
 
-                        Dim Done As Boolean = EncryptOrDecryptFile(strFileToEncrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
+                        Dim Done As Boolean = EncryptOrDecryptFile(strFileToDecrypt, lblNameFileDestinationToEnCrypt.Text, bytKey, bytIV, CryptoAction.ActionDecrypt)
 
                         If CancelAction Then
                             BWDecrypt.CancelAsync()
