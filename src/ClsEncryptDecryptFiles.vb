@@ -20,42 +20,42 @@ Public Class ClsEncryptDecryptFiles
     Public Function Encryption(Path As String) As Byte()
         Dim input As Byte() = File.ReadAllBytes(Path)
         Dim rm As New RijndaelManaged()
-        Dim d As New SHA256Cng()
+        Dim SHA256 As New SHA256Cng()
         Dim Key() As Byte
         Try
-            Key = d.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
+            Key = SHA256.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
             rm.Key = Key
             rm.Mode = CipherMode.ECB
             Using cTransform As ICryptoTransform = rm.CreateEncryptor()
                 Dim cipherText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
-                Return (cipherText)
+                Return cipherText
             End Using
         Catch ex As Exception
 
         Finally
             rm.Dispose()
-            d.Dispose()
+            SHA256.Dispose()
         End Try
 
     End Function
     Public Function Decryption(Path As String) As Byte()
         Dim input As Byte() = File.ReadAllBytes(Path)
         Dim RM As New RijndaelManaged()
-        Dim d As New SHA256Cng()
+        Dim SHA256 As New SHA256Cng()
         Dim Key() As Byte
         Try
-            Key = d.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
+            Key = SHA256.ComputeHash(ASCIIEncoding.ASCII.GetBytes(KeyStr))
             RM.Key = Key
             RM.Mode = CipherMode.ECB
             Using cTransform As ICryptoTransform = RM.CreateDecryptor()
-                Dim cipherText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
-                Return cipherText
+                Dim plainText() As Byte = cTransform.TransformFinalBlock(input, 0, input.Length)
+                Return plainText
             End Using
         Catch ex As Exception
             Throw
         Finally
             RM.Dispose()
-            d.Dispose()
+            SHA256.Dispose()
         End Try
     End Function
 

@@ -9,9 +9,9 @@ Public Class FrmEncryptDecrypt
         FileOpen.Filter = "Application|*.exe|Icon|*.ico|Image|*.jpg"
         If FileOpen.ShowDialog() = DialogResult.OK Then
             For Each FileItem As String In FileOpen.FileNames
-                Dim infoFIleItem = New FileInfo(FileItem)
-                LstFiles.Add(infoFIleItem)
-                CheckedListBoxListFiles.Items.Add(infoFIleItem.Name)
+                Dim infoFileItem = New FileInfo(FileItem)
+                LstFiles.Add(infoFileItem)
+                CheckedListBoxListFiles.Items.Add(infoFileItem.Name)
             Next
             LblCountFile.Text = "عدد الملفات: " & LstFiles.Count
         End If
@@ -36,9 +36,9 @@ Public Class FrmEncryptDecrypt
         Invoke(Sub() ToolStripDecrypt.Enabled = True)
         For i As Integer = 0 To LstFiles.Count - 1
             Try
-                Dim GetByte() As Byte = EncryptDecryptFiles.Encryption(LstFiles(i).FullName)
-                If GetByte.Length > 0 Then
-                    My.Computer.FileSystem.WriteAllBytes(LstFiles(i).FullName, GetByte, False)
+                Dim FileBytes() As Byte = EncryptDecryptFiles.Encryption(LstFiles(i).FullName)
+                If FileBytes.Length > 0 Then
+                    My.Computer.FileSystem.WriteAllBytes(LstFiles(i).FullName, FileBytes, False)
                     Dim Item As Integer = i
                     Invoke(Sub() CheckedListBoxListFiles.SetItemCheckState(Item, CheckState.Checked))
                     Invoke(Sub() CheckedListBoxListFiles.SetSelected(Item, True))
@@ -55,9 +55,9 @@ Public Class FrmEncryptDecrypt
         Invoke(Sub() ToolStripDecrypt.Enabled = False)
         For i As Integer = 0 To LstFiles.Count - 1
             Try
-                Dim GetByte() As Byte = EncryptDecryptFiles.Decryption(LstFiles(i).FullName)
-                If GetByte.Length > 0 Then
-                    My.Computer.FileSystem.WriteAllBytes(LstFiles(i).FullName, GetByte, False)
+                Dim FileBytes() As Byte = EncryptDecryptFiles.Decryption(LstFiles(i).FullName)
+                If FileBytes.Length > 0 Then
+                    My.Computer.FileSystem.WriteAllBytes(LstFiles(i).FullName, FileBytes, False)
                     Dim Item As Integer = i
                     Invoke(Sub() CheckedListBoxListFiles.SetItemCheckState(Item, CheckState.Checked))
                     Invoke(Sub() CheckedListBoxListFiles.SetSelected(Item, True))
